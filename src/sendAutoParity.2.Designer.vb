@@ -1,0 +1,51 @@
+Partial Class sendAutoParity
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents chxAutoAdd1 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAutoAddByteNum1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAutoAddValue1 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents rdbAddCycle1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdbAddCycle2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdbAddCycle3 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdbAddCycle4 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents txtAutoAddByteNum2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAutoAddValue2 As System.Windows.Forms.TextBox
+    Friend WithEvents chxAutoAdd2 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents txtAutoAddByteNum3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAutoAddValue3 As System.Windows.Forms.TextBox
+    Friend WithEvents chxAutoAdd3 As System.Windows.Forms.CheckBox
+    Friend WithEvents rabtnParitySumHL As System.Windows.Forms.RadioButton
+    Friend WithEvents timerClock As System.Windows.Forms.Timer
+    Friend WithEvents LinkLabel2 As System.Windows.Forms.LinkLabel
+    Friend WithEvents timerUpdate As System.Windows.Forms.Timer
+    Friend WithEvents linkLabelOther1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents linkLabelOther2 As System.Windows.Forms.LinkLabel
+    Friend WithEvents linkLabelOther3 As System.Windows.Forms.LinkLabel
+    Friend WithEvents linkLabelOther4 As System.Windows.Forms.LinkLabel
+    Friend WithEvents linkLabelOther5 As System.Windows.Forms.LinkLabel
+    Friend WithEvents btnTopMost As System.Windows.Forms.Button
+    Friend WithEvents chxAutoParity As System.Windows.Forms.CheckBox
+    Friend WithEvents chxAutoCr As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents rabAutoAddHL As System.Windows.Forms.RadioButton
+    Friend WithEvents rabAutoAddLH As System.Windows.Forms.RadioButton
+    Friend WithEvents btnSendPause As System.Windows.Forms.Button
+    Friend WithEvents lblShuoming As System.Windows.Forms.Label
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents cbxUdpOrTcp As System.Windows.Forms.ComboBox
+    Friend WithEvents cbxServerIp As System.Windows.Forms.ComboBox
+    Friend WithEvents cbxPort As System.Windows.Forms.ComboBox
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents btnTcpUdpStart As System.Windows.Forms.Button
+    Friend WithEvents lblServerIP As System.Windows.Forms.Label
+    Friend WithEvents lblPort As System.Windows.Forms.Label
+    Friend WithEvents lblServerStatus As System.Windows.Forms.Label
+End Class
