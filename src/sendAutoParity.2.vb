@@ -26,7 +26,7 @@ Partial Public Class sendAutoParity
     Dim boolAutoClearFlag As Boolean = False
     Dim boolHexSelectFlag As Boolean = False
     Dim boolFilterFlag As Boolean = False
-    Dim intSerialReceiveDelayMs As Integer = 20
+    Friend intSerialReceiveDelayMs As Integer = 20
     Dim strReceiveHex As String = CStr(0)
     Dim strReceiveAscii As String = CStr(0)
     Dim strReceiveSwitchTemp1 As String = CStr(0)
@@ -105,13 +105,13 @@ Partial Public Class sendAutoParity
     Dim boolTcpConnectBreak As Boolean = False
     Dim udpSendFlag As Boolean = False
     Dim intCbxOption As Integer = 0
-    Dim intCbxOption2 As Integer = 0
+    Friend intCbxOption2 As Integer = 0
     Dim intLineNumPrintf As UInteger = 0
     Dim intNumDataGrid1 As UInteger = 0
     Dim boolUpdateFlag As Boolean = False
     Dim intAutoFind As Integer = 0
     Dim intXYSeries As Integer = 0
-    Dim untXYCount As UInteger = 0
+    Friend untXYCount As UInteger = 0
     Dim intFindNext As Integer = 0
     Dim intBackColorLoopCount As Integer = 0
     Dim intAutoCheckOptionSend1 As Integer = 0

@@ -290,12 +290,12 @@ Partial Public Class sendAutoParity
 
 
     Private Sub chxAutoParity_CheckedChanged(sender As Object, e As System.EventArgs) Handles chxAutoParity.CheckedChanged
-        If chxAutoParity.Checked Then
-            autoCheck.Show()
+        If chxAutoParity.Checked And Not CBool(GetSetting("SerialPort1", "help", "chxNoHelp", "False")) Then
+            help.Show()
             ' Setting TopMost on and then straight off raises the window above others without
             ' leaving it pinned on top. The same pair is used for the other tool windows below.
-            autoCheck.TopMost = True
-            autoCheck.TopMost = False
+            help.TopMost = True
+            help.TopMost = False
         End If
     End Sub
 
@@ -855,15 +855,19 @@ Partial Public Class sendAutoParity
     Private Sub btnParitySum1_MouseEnter(sender As Object, e As System.EventArgs) Handles btnParitySum1.MouseEnter, btnParity1Sum.CheckedChanged, btnParity1Crc32.CheckedChanged, btnParity1Crc16.CheckedChanged, btnParity1Crc8.CheckedChanged
         If btnParity1Sum.Checked Then
             btnParitySum1.Text = "SUM"
+            intAutoCheckOptionSend1 = 0
         End If
         If btnParity1Crc16.Checked Then
             btnParitySum1.Text = "CRC16"
+            intAutoCheckOptionSend1 = 2
         End If
         If btnParity1Crc8.Checked Then
             btnParitySum1.Text = "CRC8"
+            intAutoCheckOptionSend1 = 1
         End If
         If btnParity1Crc32.Checked Then
             btnParitySum1.Text = "CRC32"
+            intAutoCheckOptionSend1 = 3
         End If
     End Sub
 
@@ -873,15 +877,19 @@ Partial Public Class sendAutoParity
     Private Sub btnParitySum2_MouseEnter(sender As Object, e As System.EventArgs) Handles btnParitySum2.MouseEnter, btnParity2Sum.CheckedChanged, btnParity2Crc32.CheckedChanged, btnParity2Crc16.CheckedChanged, btnParity2Crc8.CheckedChanged
         If btnParity2Sum.Checked Then
             btnParitySum2.Text = "SUM"
+            intAutoCheckOptionSend2 = 0
         End If
         If btnParity2Crc16.Checked Then
             btnParitySum2.Text = "CRC16"
+            intAutoCheckOptionSend2 = 2
         End If
         If btnParity2Crc8.Checked Then
             btnParitySum2.Text = "CRC8"
+            intAutoCheckOptionSend2 = 1
         End If
         If btnParity2Crc32.Checked Then
             btnParitySum2.Text = "CRC32"
+            intAutoCheckOptionSend2 = 3
         End If
     End Sub
 End Class

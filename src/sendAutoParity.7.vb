@@ -22,15 +22,19 @@ Partial Public Class sendAutoParity
     Private Sub btnParitySum3_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnParitySum3.MouseEnter, btnParity3Crc8.CheckedChanged, btnParity3Crc32.CheckedChanged, btnParity3Crc16.CheckedChanged, btnParity3Sum.CheckedChanged
         If btnParity3Sum.Checked Then
             btnParitySum3.Text = "SUM"
+            intAutoCheckOptionSend3 = 0
         End If
         If btnParity3Crc16.Checked Then
             btnParitySum3.Text = "CRC16"
+            intAutoCheckOptionSend3 = 2
         End If
         If btnParity3Crc8.Checked Then
             btnParitySum3.Text = "CRC8"
+            intAutoCheckOptionSend3 = 1
         End If
         If btnParity3Crc32.Checked Then
             btnParitySum3.Text = "CRC32"
+            intAutoCheckOptionSend3 = 3
         End If
 
     End Sub

@@ -1,0 +1,2 @@
+Public Class money
+End Class
