@@ -327,9 +327,9 @@ Partial Public Class sendAutoParity
                     StrAutoAddHex = "0" & StrAutoAddHex
                 Next
             End If
-            strByte4 = StrAutoAddHex.Substring(0, 2)
-            strByte3 = StrAutoAddHex.Substring(2, 2)
-            strByte2 = StrAutoAddHex.Substring(4, 2)
+            strByte4 = StrAutoAddHex.Substring(StrAutoAddHex.Length - 8, 2)
+            strByte3 = StrAutoAddHex.Substring(StrAutoAddHex.Length - 6, 2)
+            strByte2 = StrAutoAddHex.Substring(StrAutoAddHex.Length - 4, 2)
 
             i1 = CInt("&H" & strTempByte)
             i2 = CInt(Val(txtAutoAddValue))

@@ -6,5 +6,5 @@ dotnet build "$root/stubs/updatesite/UpdateSite.vbproj" -v q -nologo || exit 1
 source "$root/stubs/vserial/vserial.sh" || exit 1
 mono "$root/stubs/updatesite/bin/Debug/net48/UpdateSite.exe" 18080 &
 site=$!
-trap 'kill $site; pkill -f "link=/dev/ttyUSB9"' EXIT
+trap 'kill $site $VSERIAL_PIDS' EXIT
 http_proxy=http://127.0.0.1:18080 MONO_IOMAP=all mono "$root/src/bin/Debug/net48/obtaLia.exe"

@@ -4,7 +4,7 @@ Public Class StartTests
     Public Sub MainWindowLoadsWithNotesAndToolWindows()
         Ui.Run(Sub()
                    Dim f As sendAutoParity = Ui.MainForm()
-                   Assert.Contains("猫猫串口网络调试助手V4.9", f.txtDisplay.Text)
+                   Assert.Contains("猫猫串口网络调试助手V4.9", Ui.StartupText)
                    For Each tool As Form In New Form() {Global.obtaLia.My.MyProject.Forms.moreSendForm, Global.obtaLia.My.MyProject.Forms.autoAskForm, Global.obtaLia.My.MyProject.Forms.wordWaveform}
                        Assert.True(tool.IsHandleCreated, tool.Name)
                        Assert.False(tool.Visible, tool.Name)

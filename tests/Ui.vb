@@ -40,6 +40,9 @@ Public Module Ui
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
+    ''' <summary>What the receive box held when the main window had loaded.</summary>
+    Public StartupText As String
+
     ''' <summary>The main window as My.Application makes it: the default instance, shown.</summary>
     Public Function MainForm() As sendAutoParity
         Dim f As sendAutoParity = Global.obtaLia.My.MyProject.Forms.sendAutoParity
@@ -48,6 +51,7 @@ Public Module Ui
             ' Load's update check (th1) hands its result to this thread: let it finish here.
             Dim th1 As Thread = CType(GetType(sendAutoParity).GetField("th1", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), Thread)
             WaitFor(Function() Not th1.IsAlive, 15000)
+            StartupText = f.txtDisplay.Text
         End If
         Return f
     End Function
@@ -107,5 +111,49 @@ Public Module Ui
         Dim worker As New Thread(Sub() f.MySerialPorts_DataRecived(Nothing, Nothing))
         worker.Start()
         WaitFor(Function() Not worker.IsAlive)
+    End Sub
+
+    ''' <summary>Chooses the virtual port in COM口 and opens it; returns the device's end, open.</summary>
+    Public Function OpenVirtualPort(ByVal f As sendAutoParity) As IO.Ports.SerialPort
+        f.cbxComName.SelectedItem = "/dev/ttyUSB9"
+        If f.btnOpenSerialPort.Text = "打开串口" Then Click(f.btnOpenSerialPort)
+        Dim device As New IO.Ports.SerialPort("/dev/obtaLia-device", 9600)
+        device.Open()
+        device.DiscardInBuffer()
+        Return device
+    End Function
+
+    ''' <summary>Everything the device's end has received within ms, as hex "01-02-FF".</summary>
+    Public Function DeviceReads(ByVal device As IO.Ports.SerialPort, Optional ByVal ms As Integer = 300) As String
+        Pump(ms)
+        Dim bytes(device.BytesToRead - 1) As Byte
+        If bytes.Length > 0 Then device.Read(bytes, 0, bytes.Length)
+        Return BitConverter.ToString(bytes)
+    End Function
+
+    ''' <summary>Bytes arrive at the program's end of the port and its receive handler runs.</summary>
+    Public Sub DeviceSends(ByVal f As sendAutoParity, ByVal device As IO.Ports.SerialPort, ByVal ParamArray bytes() As Byte)
+        device.Write(bytes, 0, bytes.Length)
+        Pump(50)
+        RaiseSerialReceive(f)
+    End Sub
+
+    ''' <summary>Brings the tab pages that hold control to the front, as a user does before using it.</summary>
+    Public Sub ShowTab(ByVal control As Control)
+        Dim c As Control = control
+        While c.Parent IsNot Nothing
+            If TypeOf c Is TabPage Then CType(c.Parent, TabControl).SelectedTab = CType(c, TabPage)
+            c = c.Parent
+        End While
+    End Sub
+
+    ''' <summary>Clicks button; one the designer keeps hidden (the 校验 buttons) gets its Click raised.</summary>
+    Public Sub Click(ByVal button As Button)
+        ShowTab(button)
+        If button.Visible Then
+            button.PerformClick()
+        Else
+            GetType(Button).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(button, New Object() {EventArgs.Empty})
+        End If
     End Sub
 End Module

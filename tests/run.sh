@@ -18,6 +18,6 @@ set +e
 ip netns exec $ns env http_proxy=http://127.0.0.1:18080 MONO_IOMAP=all dotnet test tests/obtaLia.Tests.vbproj --no-build -nologo "$@" | tee /tmp/obtaLia-test.log
 status=${PIPESTATUS[0]}
 ip netns del $ns
-pkill -f 'link=/dev/ttyUSB9' || true
+kill $VSERIAL_PIDS
 sed -n 's/.*Failed: *\([0-9]*\), Passed: *\([0-9]*\).*/\2 passed, \1 failed/p' /tmp/obtaLia-test.log | tail -1
 exit $status
