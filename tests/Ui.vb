@@ -47,6 +47,7 @@ Public Module Ui
     Public Function MainForm() As sendAutoParity
         Dim f As sendAutoParity = Global.obtaLia.My.MyProject.Forms.sendAutoParity
         If Not f.Visible Then
+            If StartupText Is Nothing Then IO.File.Delete(IO.Path.Combine(IO.Directory.GetCurrentDirectory(), "obtaLiaConfig.ini"))
             f.Show()
             ' Load's update check (th1) hands its result to this thread: let it finish here.
             Dim th1 As Thread = CType(GetType(sendAutoParity).GetField("th1", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), Thread)
@@ -155,5 +156,27 @@ Public Module Ui
         Else
             GetType(Button).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(button, New Object() {EventArgs.Empty})
         End If
+    End Sub
+
+    ''' <summary>Runs trigger, which opens a modal window named formName; handle works in it and closes it.</summary>
+    Public Sub OnDialog(ByVal formName As String, ByVal handle As Action(Of Form), ByVal trigger As Action)
+        Dim failure As Exception = Nothing
+        Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   Dim dialog As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Name = formName AndAlso x.Visible)
+                                   If dialog Is Nothing Then Return
+                                   timer.Stop()
+                                   Try
+                                       handle(dialog)
+                                   Catch ex As Exception
+                                       failure = ex
+                                       dialog.Close()
+                                   End Try
+                               End Sub
+        timer.Start()
+        trigger()
+        timer.Stop()
+        timer.Dispose()
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 End Module
