@@ -17,7 +17,7 @@ Public Module UpdateSite
 
     ''' <summary>Starts serving on 127.0.0.1:port in the background; Stop the listener to end it.</summary>
     Public Function Start(ByVal port As Integer) As TcpListener
-        Dim page As Byte() = File.ReadAllBytes(Path.Combine(Path.GetDirectoryName(GetType(UpdateSite).Assembly.Location), "update.html"))
+        Dim page As Byte() = File.ReadAllBytes(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "update.html"))
         Dim listener As New TcpListener(IPAddress.Loopback, port)
         listener.Start()
         Dim worker As New Thread(Sub() Serve(listener, page)) With {.IsBackground = True}
