@@ -107,22 +107,10 @@ Public Class clock
             ' Milliseconds come from the two clock readings, plus 1000 so the value never goes
             ' below zero: start 900 and stop 200 give 300.
             Dim intResultMS As String = (1000 - CInt(strMs1) + CInt(strMs2)).ToString
-            ' Above 1000 the stop reading has passed the start one, so a second is carried: start
-            ' 200 and stop 500 give 1300, shown as 300 ms and one more second.
-            If CInt(intResultMS) > 1000 Then
-                intTimeCountSs += 1
+            ' From 1000 on the stop reading has passed the start one, and the ticks have already
+            ' counted that second: start 200 and stop 500 give 1300, shown as 300 ms.
+            If CInt(intResultMS) >= 1000 Then
                 intResultMS = (CInt(intResultMS) - 1000).ToString
-
-                If intTimeCountSs > 59 Then
-                    intTimeCountSs = 0
-
-                    intTimeCountMin += 1
-                    If intTimeCountMin > 59 Then
-                        intTimeCountMin = 0
-
-                        intTimeCountHour += 1
-                    End If
-                End If
             End If
 
             lblTimeCount.Text = intTimeCountHour.ToString + "小时" + intTimeCountMin.ToString + "分钟" + intTimeCountSs.ToString + "秒钟" + intResultMS + "毫秒"

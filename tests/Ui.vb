@@ -184,4 +184,26 @@ Public Module Ui
     Public Sub ClickCell(ByVal grid As DataGridView, ByVal column As Integer, ByVal row As Integer)
         GetType(DataGridView).GetMethod("OnCellContentClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, New Object() {New DataGridViewCellEventArgs(column, row)})
     End Sub
+
+    ''' <summary>A key pressed in the window (KeyPreview passes it to the form first).</summary>
+    Public Sub Key(ByVal f As Form, ByVal keyData As Keys)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {New KeyEventArgs(keyData)})
+    End Sub
+
+    ''' <summary>Runs trigger, which shows dialog; the user types path into it and confirms.</summary>
+    Public Sub ChooseFile(ByVal dialog As FileDialog, ByVal path As String, ByVal trigger As Action)
+        Dim field As Func(Of String, Object) = Function(name) GetType(FileDialog).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog)
+        Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   Dim form As Form = CType(field("form"), Form)
+                                   If form Is Nothing OrElse Not form.Visible Then Return
+                                   timer.Stop()
+                                   CType(field("fileNameComboBox"), ComboBox).Text = path
+                                   CType(field("openSaveButton"), Button).PerformClick()
+                               End Sub
+        timer.Start()
+        trigger()
+        timer.Stop()
+        timer.Dispose()
+    End Sub
 End Module
