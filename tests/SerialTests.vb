@@ -5,6 +5,9 @@ Public Class SerialTests
         Ui.Run(Sub()
                    Dim f As sendAutoParity = Ui.MainForm()
                    If f.btnOpenSerialPort.Text = "关闭串口" Then Ui.Click(f.btnOpenSerialPort)
+                   ' A click on COM口 lists the ports again.
+                   GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.cbxComName, New Object() {EventArgs.Empty})
+                   Assert.Contains("/dev/ttyUSB9", f.cbxComName.Items.Cast(Of String))
                    Ui.OpenVirtualPort(f).Close()
                    Assert.Equal("关闭串口", f.btnOpenSerialPort.Text)
                    Assert.Equal(Color.Green, f.btnOpenSerialPort.BackColor)
@@ -43,6 +46,20 @@ Public Class SerialTests
                        Assert.Contains("中A", f.txtDisplay.Text)
                        Assert.Equal("2", f.lblSendFrames.Text)
                        Assert.Equal("5", f.lblSendBytes.Text)
+                       ' Ctrl+2 sends area 2, Alt+2 and 清空 clear; nothing goes out while 暂停发送 holds.
+                       f.chxHexSend2.Checked = True
+                       f.txtSendData2.Text = "0C"
+                       Ui.Key(f, Keys.Control Or Keys.D2)
+                       Assert.Equal("0C", Ui.DeviceReads(device))
+                       Ui.Click(f.btnSendPause)
+                       Ui.Key(f, Keys.Control Or Keys.D2)
+                       Assert.Equal("", Ui.DeviceReads(device))
+                       Ui.Click(f.btnSendPause)
+                       Ui.Key(f, Keys.Alt Or Keys.D2)
+                       Assert.Equal("", f.txtSendData2.Text)
+                       f.txtSendData3.Text = "0D"
+                       Ui.Click(f.btnClear3)
+                       Assert.Equal("", f.txtSendData3.Text)
                    End Using
                End Sub)
     End Sub
