@@ -15,12 +15,7 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
     End Enum
 
     Public Enum ScrollType
-        SmallDecrement
-        SmallIncrement
-        LargeDecrement
-        LargeIncrement
-        First
-        Last
+        Last = 5
     End Enum
 
     Public Class Chart
