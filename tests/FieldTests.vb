@@ -94,10 +94,9 @@ Public Class FieldTests
                    Assert.Equal(0, wave.Chart1.Series(0).Points.Count)
                    ' The mouse wheel zooms the fixed view out and in.
                    wave.chxAutoZoom.Checked = False
-                   Dim wheel As Reflection.MethodInfo = GetType(Control).GetMethod("OnMouseWheel", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                   wheel.Invoke(wave.Chart1, New Object() {New MouseEventArgs(MouseButtons.None, 0, 0, 0, 120)})
+                   Ui.CallHidden(GetType(Control), "OnMouseWheel", wave.Chart1, New MouseEventArgs(MouseButtons.None, 0, 0, 0, 120))
                    Assert.Equal(101.0, wave.Chart1.ChartAreas(0).AxisX.ScaleView.Size)
-                   wheel.Invoke(wave.Chart1, New Object() {New MouseEventArgs(MouseButtons.None, 0, 0, 0, -120)})
+                   Ui.CallHidden(GetType(Control), "OnMouseWheel", wave.Chart1, New MouseEventArgs(MouseButtons.None, 0, 0, 0, -120))
                    Assert.Equal(100.0, wave.Chart1.ChartAreas(0).AxisX.ScaleView.Size)
                    wave.chxAutoZoom.Checked = True
                    wave.Close()

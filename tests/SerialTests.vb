@@ -6,7 +6,7 @@ Public Class SerialTests
                    Dim f As sendAutoParity = Ui.MainForm()
                    If f.btnOpenSerialPort.Text = "关闭串口" Then Ui.Click(f.btnOpenSerialPort)
                    ' A click on COM口 lists the ports again.
-                   GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.cbxComName, New Object() {EventArgs.Empty})
+                   Ui.CallHidden(GetType(Control), "OnClick", f.cbxComName, EventArgs.Empty)
                    Assert.Contains("/dev/ttyUSB9", f.cbxComName.Items.Cast(Of String))
                    Ui.OpenVirtualPort(f).Close()
                    Assert.Equal("关闭串口", f.btnOpenSerialPort.Text)

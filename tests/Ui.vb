@@ -80,30 +80,24 @@ Public Module Ui
     ''' </summary>
     Public Function Answering(ByVal answer As DialogResult, ByVal action As Action) As List(Of String)
         Dim seen As New List(Of String)
-        Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   For Each box As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                       If box.GetType().Name = "MessageBoxForm" AndAlso box.Visible Then
-                                           Dim text As FieldInfo = box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                                           seen.Add(box.Text & "|" & CStr(text.GetValue(box)))
-                                           box.DialogResult = answer
-                                       End If
-                                   Next
-                               End Sub
-        timer.Start()
-        Try
-            action()
-            Pump(200)
-        Finally
-            timer.Stop()
-            timer.Dispose()
-        End Try
+        WhileTicking(Sub(timer)
+                         For Each box As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                             If box.GetType().Name = "MessageBoxForm" AndAlso box.Visible Then
+                                 Dim text As FieldInfo = box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                 seen.Add(box.Text & "|" & CStr(text.GetValue(box)))
+                                 box.DialogResult = answer
+                             End If
+                         Next
+                     End Sub, Sub()
+                                  action()
+                                  Pump(200)
+                              End Sub)
         Return seen
     End Function
 
     ''' <summary>A right click on control: its menu opens with the control as its source.</summary>
     Public Sub RightClick(ByVal control As Control)
-        GetType(ContextMenuStrip).GetMethod("SetSourceControl", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control.ContextMenuStrip, New Object() {control})
+        CallHidden(GetType(ContextMenuStrip), "SetSourceControl", control.ContextMenuStrip, control)
         control.ContextMenuStrip.Show(control, Point.Empty)
     End Sub
 
@@ -154,56 +148,64 @@ Public Module Ui
         If button.Visible Then
             button.PerformClick()
         Else
-            GetType(Button).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(button, New Object() {EventArgs.Empty})
+            CallHidden(GetType(Button), "OnClick", button, EventArgs.Empty)
         End If
     End Sub
 
     ''' <summary>Runs trigger, which opens a modal window named formName; handle works in it and closes it.</summary>
     Public Sub OnDialog(ByVal formName As String, ByVal handle As Action(Of Form), ByVal trigger As Action)
         Dim failure As Exception = Nothing
-        Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   Dim dialog As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Name = formName AndAlso x.Visible)
-                                   If dialog Is Nothing Then Return
-                                   timer.Stop()
-                                   Try
-                                       handle(dialog)
-                                   Catch ex As Exception
-                                       failure = ex
-                                       dialog.Close()
-                                   End Try
-                               End Sub
-        timer.Start()
-        trigger()
-        timer.Stop()
-        timer.Dispose()
+        WhileTicking(Sub(timer)
+                         Dim dialog As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Name = formName AndAlso x.Visible)
+                         If dialog Is Nothing Then Return
+                         timer.Stop()
+                         Try
+                             handle(dialog)
+                         Catch ex As Exception
+                             failure = ex
+                             dialog.Close()
+                         End Try
+                     End Sub, trigger)
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
     ''' <summary>A click on the content of a grid cell, such as a row's button.</summary>
     Public Sub ClickCell(ByVal grid As DataGridView, ByVal column As Integer, ByVal row As Integer)
-        GetType(DataGridView).GetMethod("OnCellContentClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, New Object() {New DataGridViewCellEventArgs(column, row)})
+        CallHidden(GetType(DataGridView), "OnCellContentClick", grid, New DataGridViewCellEventArgs(column, row))
     End Sub
 
     ''' <summary>A key pressed in the window (KeyPreview passes it to the form first).</summary>
     Public Sub Key(ByVal f As Form, ByVal keyData As Keys)
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {New KeyEventArgs(keyData)})
+        CallHidden(GetType(Control), "OnKeyDown", f, New KeyEventArgs(keyData))
     End Sub
 
     ''' <summary>Runs trigger, which shows dialog; the user types path into it and confirms.</summary>
     Public Sub ChooseFile(ByVal dialog As FileDialog, ByVal path As String, ByVal trigger As Action)
         Dim field As Func(Of String, Object) = Function(name) GetType(FileDialog).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog)
-        Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   Dim form As Form = CType(field("form"), Form)
-                                   If form Is Nothing OrElse Not form.Visible Then Return
-                                   timer.Stop()
-                                   CType(field("fileNameComboBox"), ComboBox).Text = path
-                                   CType(field("openSaveButton"), Button).PerformClick()
-                               End Sub
-        timer.Start()
-        trigger()
-        timer.Stop()
-        timer.Dispose()
+        WhileTicking(Sub(timer)
+                         Dim form As Form = CType(field("form"), Form)
+                         If form Is Nothing OrElse Not form.Visible Then Return
+                         timer.Stop()
+                         CType(field("fileNameComboBox"), ComboBox).Text = path
+                         CType(field("openSaveButton"), Button).PerformClick()
+                     End Sub, trigger)
+    End Sub
+
+    ''' <summary>Runs trigger while tick runs every 50 ms on this thread, also inside any modal window trigger opens.</summary>
+    Private Sub WhileTicking(ByVal tick As Action(Of System.Windows.Forms.Timer), ByVal trigger As Action)
+        Using timer As New System.Windows.Forms.Timer With {.Interval = 50}
+            AddHandler timer.Tick, Sub() tick(timer)
+            timer.Start()
+            Try
+                trigger()
+            Finally
+                timer.Stop()
+            End Try
+        End Using
+    End Sub
+
+    ''' <summary>Calls the protected or internal method name, declared by owner, on target, as the framework would.</summary>
+    Public Sub CallHidden(ByVal owner As Type, ByVal name As String, ByVal target As Object, ByVal ParamArray args() As Object)
+        owner.GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, args)
     End Sub
 End Module
