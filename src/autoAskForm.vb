@@ -69,10 +69,10 @@ Public Class autoAskForm
                 Dim strTemp3() As String
                 strTemp3 = Split(strText(m + 1 + i), ":=")
 
-                Me.DataGridView1.Rows(i).Cells(1).Value = strTemp3(1)
+                Me.DataGridView1.Rows(i).Cells(1).Value = CBool(strTemp3(1))
                 Me.DataGridView1.Rows(i).Cells(2).Value = strTemp3(2)
                 Me.DataGridView1.Rows(i).Cells(3).Value = strTemp3(3)
-                Me.DataGridView1.Rows(i).Cells(4).Value = strTemp3(4)
+                Me.DataGridView1.Rows(i).Cells(4).Value = CBool(strTemp3(4))
                 Me.DataGridView1.Rows(i).Cells(5).Value = strTemp3(5)
             Next
         Catch ex As Exception

@@ -2,12 +2,7 @@ Public Class clock
     Private ooriginalregion As System.Drawing.Region = Nothing
     Private bformdragging As Boolean = False
     Private opointclicked As System.Drawing.Point
-    Private intTimeCountMs As Integer = 0
-    Private intTimeCountSs As Integer = 0
-    Private intTimeCountMin As Integer = 0
-    Private intTimeCountHour As Integer = 0
-    Private strMs1 As String = 0
-    Private strMs2 As String = 0
+    Private dateStart As Date
 
     Private Sub clock_MouseDown1(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         bformdragging = True
@@ -60,25 +55,6 @@ Public Class clock
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         lblTime.Text = Date.Now.ToString("HH:mm:ss(fff)")
         lblDate.Text = Date.Now.ToString("yyyy-MM-dd ")
-
-        ' Each tick is 100 ms after the interval set on load, so ten ticks make one second. This
-        ' count gives only whole seconds; the milliseconds come from the clock readings.
-        intTimeCountMs += 1
-        If intTimeCountMs > 9 Then
-            intTimeCountMs = 0
-
-            intTimeCountSs += 1
-            If intTimeCountSs > 59 Then
-                intTimeCountSs = 0
-
-                intTimeCountMin += 1
-                If intTimeCountMin > 59 Then
-                    intTimeCountMin = 0
-
-                    intTimeCountHour += 1
-                End If
-            End If
-        End If
     End Sub
 
     Private Sub btnClockClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClockClose.Click
@@ -91,29 +67,17 @@ Public Class clock
         ' the designer text must stay the same.
         If btnCount.Text = "开始" Then
             btnCount.Text = "停止"
-            lblStartTime.Text = Date.Now.ToString("HH:mm:ss(fff)")
-            ' The format puts the three millisecond digits at index 9, so 12:34:56(789) gives 789.
-            strMs1 = lblStartTime.Text.Substring(9, 3)
-
-            ' Counters restart here so the tick count covers only this run.
-            intTimeCountMs = 0
-            intTimeCountSs = 0
-            intTimeCountMin = 0
-            intTimeCountHour = 0
+            ' Whole milliseconds, as shown, so the result is the difference of the two readings.
+            dateStart = Date.Now
+            dateStart = dateStart.AddTicks(-(dateStart.Ticks Mod TimeSpan.TicksPerMillisecond))
+            lblStartTime.Text = dateStart.ToString("HH:mm:ss(fff)")
         Else
             btnCount.Text = "开始"
-            Label4.Text = Date.Now.ToString("HH:mm:ss(fff)")
-            strMs2 = Label4.Text.Substring(9, 3)
-            ' Milliseconds come from the two clock readings, plus 1000 so the value never goes
-            ' below zero: start 900 and stop 200 give 300.
-            Dim intResultMS As String = (1000 - CInt(strMs1) + CInt(strMs2)).ToString
-            ' From 1000 on the stop reading has passed the start one, and the ticks have already
-            ' counted that second: start 200 and stop 500 give 1300, shown as 300 ms.
-            If CInt(intResultMS) >= 1000 Then
-                intResultMS = (CInt(intResultMS) - 1000).ToString
-            End If
-
-            lblTimeCount.Text = intTimeCountHour.ToString + "小时" + intTimeCountMin.ToString + "分钟" + intTimeCountSs.ToString + "秒钟" + intResultMS + "毫秒"
+            Dim dateStop As Date = Date.Now
+            dateStop = dateStop.AddTicks(-(dateStop.Ticks Mod TimeSpan.TicksPerMillisecond))
+            Label4.Text = dateStop.ToString("HH:mm:ss(fff)")
+            Dim span As TimeSpan = dateStop - dateStart
+            lblTimeCount.Text = Int(span.TotalHours).ToString + "小时" + span.Minutes.ToString + "分钟" + span.Seconds.ToString + "秒钟" + span.Milliseconds.ToString + "毫秒"
         End If
     End Sub
 

@@ -155,7 +155,7 @@ Partial Public Class sendAutoParity
                     intCheckHeader = 1
                     intStartPos = InStr(1, strDat, strHeader)
 
-                    txtAnLogInf.AppendText(" 帧头起始位置为数据包的第" & intStartPos.ToString & "个字节" & vbCrLf)
+                    txtAnLogInf.AppendText(" 帧头起始位置为数据包的第" & ((intStartPos - 1) \ 3 + 1).ToString & "个字节" & vbCrLf)
                     ' InStr is 1-based. After this, intStartPos is the 0-based character offset of
                     ' the header, and the field start is counted from the header rather than from
                     ' the frame start.
@@ -168,7 +168,7 @@ Partial Public Class sendAutoParity
 
             End If
             If intCheckHeader = 1 Then
-                If strDat.Length - intStartPos - intStart >= intStep Then 'Changed at 2021102
+                If strDat.Length - intStartPos - intStart * 3 >= intStep * 3 Then 'Changed at 2021102
                     ' Fields are hex text with three characters per byte ("XX "), so byte offsets
                     ' are multiplied by 3. Example: "AA 55 01 02 03 " with start 2 and length 2
                     ' gives "01 02 ".
@@ -232,8 +232,7 @@ Partial Public Class sendAutoParity
         Catch ex As Exception
 
             intLineNumPrintf += 1
-            ' Any failure in the extraction or the conversions lands here, including a Substring
-            ' that runs past the end of the frame.
+            ' Any failure in the conversions lands here.
             txtAnLogInf.AppendText(intLineNumPrintf.ToString & ":" & "ERROR 101..字段步长值最多8个字节" & vbCrLf)
 
             If chxAutoCLearDebug.Checked = True And intLineNumPrintf > 500 Then
@@ -550,8 +549,9 @@ Partial Public Class sendAutoParity
         moreSendForm.moreSendFormConfigSave(Directory.GetCurrentDirectory & "\obtaLiaConfig.ini")
         autoAskForm.autoAskFormConfigSave(Directory.GetCurrentDirectory & "\obtaLiaConfig.ini")
         Try
-            ' If Close or Abort throws, End is skipped and the process is not terminated here.
-            ssocket.Close()
+            ' With no server created yet the socket is Nothing: End is skipped and the process ends
+            ' with its window.
+            If cbxUdpOrTcp.SelectedIndex = 0 Then ssocket.Close() Else ssocketTcp.Close()
             thsocket.Abort()
             End
 

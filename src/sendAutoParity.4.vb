@@ -110,9 +110,8 @@ Partial Public Class sendAutoParity
     Private Sub chxTimerSend1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chxTimerSend1.CheckedChanged
 
         If chxTimerSend1.Checked Then '定时发送开启
-            ' The interval box is locked while the timer runs, and its value is read once here.
+            ' The interval box is locked while the timer runs; its TextChanged has set the interval.
             txtTimerSend1.Enabled = False
-            Timer1.Interval = Val(txtTimerSend1.Text)
             Timer1.Start()
         Else
             txtTimerSend1.Enabled = True
@@ -124,7 +123,6 @@ Partial Public Class sendAutoParity
 
         If chxTimerSend2.Checked Then '定时发送开启
             txtTimerSend2.Enabled = False
-            Timer2.Interval = Val(txtTimerSend2.Text)
             Timer2.Start()
         Else
             txtTimerSend2.Enabled = True
@@ -135,7 +133,6 @@ Partial Public Class sendAutoParity
     Private Sub chxTimerSend3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chxTimerSend3.CheckedChanged
         If chxTimerSend3.Checked Then '定时发送开启
             txtTimerSend3.Enabled = False
-            Timer3.Interval = Val(txtTimerSend3.Text)
             Timer3.Start()
         Else
             txtTimerSend3.Enabled = True
@@ -628,9 +625,7 @@ Partial Public Class sendAutoParity
                         MySerialPorts.Write(BytesDataAscii, 0, BytesDataAscii.Length)
                     End If
 
-                    ' This adds characters, not encoded bytes, so a Chinese character counts once
-                    ' although two bytes go out.
-                    intSendBytesCount += strTemp.Length
+                    intSendBytesCount += BytesDataAscii.Length
 
                     If btnPauseDisplay.Text = "暂停显示" And chxSendDisplay.Checked Then
                         Dim strTemp1 As String = strDiaplayFormatTx(strDisplayDateTimeFormat) + strTemp + " "

@@ -220,9 +220,6 @@ Partial Public Class sendAutoParity
                 strSendString = Trim(strSendString)
                 MyArray = Split(strSendString, " ")
 
-                ' The token count is added to the send byte counter every time this sum is
-                ' computed.
-                intSendBytesCount += MyArray.Length
                 Dim iCountSum As UInt32
                 For i As Integer = 0 To MyArray.Length - 1
                     ' Tokens are parsed with CInt, so values above FF are accepted and summed

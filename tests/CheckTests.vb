@@ -39,6 +39,7 @@ Public Class CheckTests
                    Dim f As sendAutoParity = Ui.MainForm()
                    SaveSetting("SerialPort1", "help", "chxNoHelp", "True")
                    Using device = Ui.OpenVirtualPort(f)
+                       Ui.Click(f.btnClearData)
                        f.chxHexSend1.Checked = True
                        f.btnParity1Crc16.Checked = True
                        f.rabtnParitySumHL.Checked = True
@@ -51,6 +52,14 @@ Public Class CheckTests
                        Ui.Click(f.btnSendData1)
                        Assert.Equal("01-02-03-61-61", Ui.DeviceReads(device))
                        Assert.Equal("01 02 04 A3 20", f.txtSendData1.Text)
+                       ' A SUM check counts no bytes of its own: 发字节 counts what goes out.
+                       f.btnParity1Sum.Checked = True
+                       f.rabtnParityLowByte.Checked = True
+                       f.txtSendData1.Text = "01 02 04 07"
+                       Ui.Click(f.btnSendData1)
+                       Ui.Click(f.btnSendData1)
+                       Assert.Equal("01-02-04-07-01-02-05-08", Ui.DeviceReads(device))
+                       Assert.Equal("13", f.lblSendBytes.Text)
                        f.chxAutoParity.Checked = False
                        f.chxAutoAdd1.Checked = False
                        f.btnParity1Sum.Checked = True

@@ -34,9 +34,9 @@ Public Class ConfigTests
                    For i As Integer = 0 To 4
                        forms.autoAskForm.DataGridView1.Rows(0).Cells(i + 1).Value = rule(i)
                    Next
-                   ' A server tab used earlier in this test process leaves its socket, and closing
+                   ' A server tab used earlier in this test process leaves its thread, and closing
                    ' would then End the process: the test host must outlive the window.
-                   GetType(sendAutoParity).GetField("ssocket", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, Nothing)
+                   GetType(sendAutoParity).GetField("thsocket", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, Nothing)
                    f.Close()
                    Dim path As String = IO.Path.Combine(IO.Directory.GetCurrentDirectory(), "obtaLiaConfig.ini")
                    Dim records() As String = Split(IO.File.ReadAllText(path), ":=End").Select(Function(r) r.Trim()).ToArray()
@@ -58,6 +58,7 @@ Public Class ConfigTests
                    Assert.Equal(saved, restored())
                    Assert.Equal("0A 0B", forms.moreSendForm.DataGridView1.Rows(0).Cells(2).Value)
                    Assert.Equal("answer", forms.autoAskForm.DataGridView1.Rows(0).Cells(3).Value)
+                   Assert.Equal({True, True}, {forms.autoAskForm.DataGridView1.Rows(0).Cells(1).Value, forms.autoAskForm.DataGridView1.Rows(0).Cells(4).Value})
 
                    ' 导出配置 writes the same records; 载入配置 brings them back.
                    Dim exported As String = IO.Path.Combine(IO.Path.GetTempPath(), "obtaLia-export.ini")

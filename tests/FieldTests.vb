@@ -33,6 +33,7 @@ Public Class FieldTests
                    Using device = Ui.OpenVirtualPort(f)
                        Ui.DeviceSends(f, device, &HAA, &H55, &H1, &H2, &H3)
                        Assert.Contains("结果转换为整数258", f.txtAnLogInf.Text)
+                       Assert.Contains("检测到帧头55 帧头起始位置为数据包的第2个字节", f.txtAnLogInf.Text)
                        Assert.Equal({258.0, 1.0, 3.0}, wave.Chart1.Series.Select(Function(s) s.Points.Last().Y).ToArray())
                        f.rdbWord1XiaoDuan.Checked = True
                        Ui.DeviceSends(f, device, &HAA, &H55, &H1, &H2, &H3)
@@ -40,6 +41,8 @@ Public Class FieldTests
                        Assert.Equal(513.0, wave.Chart1.Series(0).Points.Last().Y)
                        Ui.DeviceSends(f, device, &HBB, &H1, &H2)
                        Assert.Contains("Error未检测到帧头..", f.txtAnLogInf.Text)
+                       Assert.Contains("Error字段位置长度不足步长值..", f.txtAnLogInf.Text)
+                       Assert.DoesNotContain("ERROR 101", f.txtAnLogInf.Text)
                        Ui.Click(f.Button4)
                        Assert.Equal("", f.txtAnLogInf.Text)
                        Ui.Click(f.btnPauseWordAn)

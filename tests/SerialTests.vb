@@ -45,7 +45,7 @@ Public Class SerialTests
                        Assert.Equal("D6-D0-41", Ui.DeviceReads(device))
                        Assert.Contains("中A", f.txtDisplay.Text)
                        Assert.Equal("2", f.lblSendFrames.Text)
-                       Assert.Equal("5", f.lblSendBytes.Text)
+                       Assert.Equal("6", f.lblSendBytes.Text)
                        ' Ctrl+2 sends area 2, Alt+2 and 清空 clear; nothing goes out while 暂停发送 holds.
                        f.chxHexSend2.Checked = True
                        f.txtSendData2.Text = "0C"
@@ -92,6 +92,13 @@ Public Class SerialTests
                        f.chxTimerSend2.Checked = False
                        Assert.True(sent.Split("-"c).Length >= 3, sent)
                        Assert.Equal("", Ui.DeviceReads(device, 300))
+                       ' An empty period box sends every millisecond.
+                       f.txtTimerSend2.Text = ""
+                       f.chxTimerSend2.Checked = True
+                       sent = Ui.DeviceReads(device, 300)
+                       f.chxTimerSend2.Checked = False
+                       f.txtTimerSend2.Text = "500"
+                       Assert.True(sent.Split("-"c).Length >= 3, sent)
                    End Using
                End Sub)
     End Sub

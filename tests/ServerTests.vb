@@ -79,6 +79,9 @@ Public Class ServerTests
                        Dim reply(1) As Byte
                        Assert.Equal(2, client.GetStream().Read(reply, 0, 2))
                        Assert.Equal("ok", Encoding.ASCII.GetString(reply))
+                       ' The server notices the close before it stops, not in a later test.
+                       client.Close()
+                       Assert.True(Ui.WaitFor(Function() f.txtDisplay.Text.Contains(sender & " 断开连接")), f.txtDisplay.Text)
                    End Using
                    Ui.Click(f.btnTcpUdpStart)
                    Assert.Equal("创建服务器", f.btnTcpUdpStart.Text)
