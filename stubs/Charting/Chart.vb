@@ -29,14 +29,14 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
         Inherits Control
         Implements ISupportInitialize
 
-        Public ReadOnly Property ChartAreas As ChartAreaCollection
+        Public ReadOnly Property ChartAreas As ChartCollection(Of ChartArea)
         Public ReadOnly Property Legends As New Collection(Of Legend)
-        Public ReadOnly Property Series As SeriesCollection
+        Public ReadOnly Property Series As ChartCollection(Of Series)
         Public ReadOnly Property Titles As New TitleCollection
 
         Public Sub New()
-            ChartAreas = New ChartAreaCollection(Me)
-            Series = New SeriesCollection(Me)
+            ChartAreas = New ChartCollection(Of ChartArea)(Me, Sub(area, chart) area.Owner = chart)
+            Series = New ChartCollection(Of Series)(Me, Sub(s, chart) s.Points.Owner = chart)
             DoubleBuffered = True
             ResizeRedraw = True
             BackColor = Color.White
@@ -143,36 +143,19 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
         End Sub
     End Class
 
-    Public Class ChartAreaCollection
-        Inherits Collection(Of ChartArea)
+    ''' <summary>The chart's areas or series: each item added is joined to the chart, which repaints.</summary>
+    Public Class ChartCollection(Of T)
+        Inherits Collection(Of T)
         Private ReadOnly owner As Chart
+        Private ReadOnly join As Action(Of T, Chart)
 
-        Friend Sub New(chart As Chart)
+        Friend Sub New(chart As Chart, joinItem As Action(Of T, Chart))
             owner = chart
+            join = joinItem
         End Sub
 
-        Protected Overrides Sub InsertItem(index As Integer, item As ChartArea)
-            item.Owner = owner
-            MyBase.InsertItem(index, item)
-            owner.Invalidate()
-        End Sub
-
-        Protected Overrides Sub ClearItems()
-            MyBase.ClearItems()
-            owner.Invalidate()
-        End Sub
-    End Class
-
-    Public Class SeriesCollection
-        Inherits Collection(Of Series)
-        Private ReadOnly owner As Chart
-
-        Friend Sub New(chart As Chart)
-            owner = chart
-        End Sub
-
-        Protected Overrides Sub InsertItem(index As Integer, item As Series)
-            item.Points.Owner = owner
+        Protected Overrides Sub InsertItem(index As Integer, item As T)
+            join(item, owner)
             MyBase.InsertItem(index, item)
             owner.Invalidate()
         End Sub
