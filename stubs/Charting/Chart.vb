@@ -299,8 +299,9 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
 
         ''' <summary>Last: the view ends at the highest value, starting no lower than Minimum.</summary>
         Public Sub Scroll(scrollType As ScrollType)
+            If Double.IsNaN(Size) Then Return
             Dim all As List(Of Double) = axis.Values()
-            If all.Count = 0 OrElse Double.IsNaN(Size) Then Return
+            If all.Count = 0 Then Return
             Position = Math.Max(If(Double.IsNaN(axis.Minimum), all.Min(), axis.Minimum), all.Max() - Size)
         End Sub
     End Class
