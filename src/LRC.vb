@@ -5,8 +5,9 @@ Public Class LRC
         For i = i_start To n
             l += (("&H" + array(i)))
         Next
-        ' Two's complement of the low byte of the sum, e.g. 01+02 gives FD.
-        Return Hex(((l And 255) Xor 255) + 1)
+        ' Two's complement of the low byte of the sum as one byte of two hex digits, e.g. 01+02
+        ' gives FD and 01+FF gives 00.
+        Return ((((l And 255) Xor 255) + 1) And 255).ToString("X2")
     End Function
    
 End Class

@@ -29,11 +29,11 @@ Public Class getURLContent
         strWebContent = ""
         Dim Get_myData As System.IO.Stream
         Get_myData = WebRequest.Create(strUrladress).GetResponse.GetResponseStream()
-        Dim readerForeground As New StreamReader(Get_myData, System.Text.Encoding.UTF8)
-        Dim strTemp As String = readerForeground.ReadToEnd()
-        ' Empty string when the pattern does not match.
-        strWebContent = Regex.Match(strTemp, strContent).ToString
-        readerForeground.Dispose()
+        Using readerForeground As New StreamReader(Get_myData, System.Text.Encoding.UTF8)
+            Dim strTemp As String = readerForeground.ReadToEnd()
+            ' Empty string when the pattern does not match.
+            strWebContent = Regex.Match(strTemp, strContent).ToString
+        End Using
          
 
     End Function

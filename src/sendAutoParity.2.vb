@@ -213,7 +213,14 @@ Partial Public Class sendAutoParity
             ' The endpoint comes from the labels, not the combo boxes. Val turns non-numeric text
             ' into 0.
             epNew = New IPEndPoint(IPAddress.Parse(lblServerIP.Text), Val(lblPort.Text))    ' 本机的IP地址 端口
-            ssocketTcp.Bind(epNew)
+            Try
+                ssocketTcp.Bind(epNew)
+            Catch ex As Exception
+                ' As in UDPWaitData, a failed bind (such as a port already in use) is reported
+                ' before the thread ends.
+                MessageBox.Show("本地服务器IP设置无效", "Error")
+                Exit Sub
+            End Try
             ssocketTcp.Listen(100)
             Dim nrecv As Integer = 0
             Dim strtemp As String = Nothing
@@ -233,15 +240,20 @@ Partial Public Class sendAutoParity
                 While boolUdpConnectSuccess
                     ' Dim bs(2048) gives 2049 bytes, and a fresh buffer is made for each Receive.
                     Dim bs(2048) As Byte ''这是收到的。
-                    nrecv = sSocketNew.Receive(bs)
+                    Try
+                        nrecv = sSocketNew.Receive(bs)
+                    Catch ex As SocketException
+                        ' A reset connection ends this client like a normal close.
+                        nrecv = 0
+                    End Try
                     ' The TCP peer is stored in the UDP client fields so display and reply code
                     ' can treat both modes the same way.
                     udpClientIp = ipNew
                     udpClientPort = portNew
 
-                    ' Receive returning 0 means the peer closed the connection. That ends this
-                    ' client and reports the disconnect. Any exception ends the whole listener,
-                    ' because the Catch sits outside both loops.
+                    ' Receive returning 0 means the peer closed or reset the connection. That
+                    ' ends this client and reports the disconnect. Any other exception ends the
+                    ' whole listener, because the Catch sits outside both loops.
                     If nrecv > 0 Then
                         uintReceiveFramesCount += 1
                         uintReceiveBytesCount = uintReceiveBytesCount + nrecv
@@ -269,6 +281,7 @@ Partial Public Class sendAutoParity
                     End If
                 End While
                 Me.Invoke(udpTcpDelegate, ipNew + ":" + portNew + " 断开连接", ipNew + ":" + portNew + " 断开连接")
+                sSocketNew.Close()
             End While
         Catch ex As Exception
         End Try

@@ -212,11 +212,11 @@ Partial Public Class sendAutoParity
                     '下面是波形显示程序，对第一个字段asddb的结果strWord4进行波形显示
 
                     If wordWaveform.Visible = True Then
-                        ' CInt throws for values outside the Integer range, such as a 4-byte field
-                        ' of 80000000 or more. The Catch then logs the same step-length message.
-                        If intXYSeries = 1 Then wordWaveform.Chart1AddPointSeries0(untXYCount, CInt(strWord4)) 'modified 20180917
-                        If intXYSeries = 2 Then wordWaveform.Chart1AddPointSeries1(untXYCount, CInt(strWord4)) 'modified 20180917
-                        If intXYSeries = 3 Then wordWaveform.Chart1AddPointSeries2(untXYCount, CInt(strWord4)) 'modified 20180917
+                        ' CUInt takes any 4-byte field, 80000000 and above included. A longer
+                        ' field above FFFFFFFF throws, and the Catch logs the step-length message.
+                        If intXYSeries = 1 Then wordWaveform.Chart1AddPointSeries0(untXYCount, CUInt(strWord4)) 'modified 20180917
+                        If intXYSeries = 2 Then wordWaveform.Chart1AddPointSeries1(untXYCount, CUInt(strWord4)) 'modified 20180917
+                        If intXYSeries = 3 Then wordWaveform.Chart1AddPointSeries2(untXYCount, CUInt(strWord4)) 'modified 20180917
                     End If
                 Else
                     intLineNumPrintf += 1
@@ -283,9 +283,9 @@ Partial Public Class sendAutoParity
         For i = 0 To port.Length - 1
             cbxComName.Items.Add(port(i))
         Next
-        ' With no ports found, index 0 does not exist and this throws. The caller in Load swallows
-        ' the error, so the rest of this method, including display option 6, is skipped.
-        If cbxComName.SelectedIndex = -1 Then cbxComName.SelectedIndex = 0
+        ' With no ports found there is no index 0: the port name is then left as it is, and the
+        ' other defaults, including display option 6, are still set.
+        If cbxComName.SelectedIndex = -1 And cbxComName.Items.Count > 0 Then cbxComName.SelectedIndex = 0
 
         ' Defaults are chosen by list position, so reordering the combo items changes the
         ' defaults.
@@ -299,7 +299,7 @@ Partial Public Class sendAutoParity
         lblComStatus.ForeColor = Color.Black
 
         With MySerialPorts
-            .PortName = cbxComName.Items(cbxComName.SelectedIndex).ToString()
+            If cbxComName.SelectedIndex >= 0 Then .PortName = cbxComName.Items(cbxComName.SelectedIndex).ToString()
             .BaudRate = cbxBoudRate.Items(cbxBoudRate.SelectedIndex).ToString()
             .DataBits = cbxDataBits.Items(cbxDataBits.SelectedIndex).ToString()
             .StopBits = cbxStopBits.Items(cbxStopBits.SelectedIndex).ToString()

@@ -549,11 +549,12 @@ Partial Public Class sendAutoParity
 
     ''' <summary>
     ''' Sends one unit's text as hex bytes or GB2312 text over UDP or the serial port, echoes and
-    ''' logs it, and updates the counters. In hex mode it also copies the text to strSendStringTemp,
-    ''' which the auto-add step works on.
+    ''' logs it, and updates the counters. It first copies the unit's text to strSendStringTemp,
+    ''' which the auto-add step of the same unit works on.
     ''' </summary>
     Private Sub SendData(ByVal strSendString As String)
         Try
+            strSendStringTemp = strSendString
             ' The length before the echo marks where the new text starts, so only the echo is
             ' coloured red below.
             Dim SelectPostion As UInt32 = txtDisplay.TextLength    '记录文本框长度位置
@@ -561,7 +562,6 @@ Partial Public Class sendAutoParity
             If strSendString.Length > 0 And btnSendPause.Text = "暂停发送" Then
 
                 If boolHexSelectFlag = True Then
-                    strSendStringTemp = strSendString
                     If strSendString.Length > 0 Then
 
                         Try
@@ -751,7 +751,7 @@ Partial Public Class sendAutoParity
                 If _Cal.Length = 1 Then
                     _Cal = "0" + _Cal
                 End If
-                txtSendData1.Text += _Cal
+                txtSendData1.Text += " " + _Cal
             End If
             If intAutoCheckOptionSend1 = 5 Then
                 Dim instance As New LRC
@@ -760,7 +760,7 @@ Partial Public Class sendAutoParity
                 If _Cal.Length = 1 Then
                     _Cal = "0" + _Cal
                 End If
-                txtSendData1.Text += _Cal
+                txtSendData1.Text += " " + _Cal
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message)

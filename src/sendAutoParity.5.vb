@@ -36,10 +36,10 @@ Partial Public Class sendAutoParity
                 Dim mybcc As New BCC
                 Dim arratestst() As Byte = CType(stringToHexStrArr(Me.txtSendData2.Text), Byte())
                 Dim myBcCTemp As String = Hex(mybcc.checksum(arratestst, 0, arratestst.Length - 1))
-                ' A one-digit result is padded, so 5 becomes "05". Unlike options 0 to 3, no space
+                ' A one-digit result is padded, so 5 becomes "05". As with options 0 to 3, a space
                 ' is put in front of it.
                 If myBcCTemp.Length = 1 Then myBcCTemp = "0" + myBcCTemp
-                Me.txtSendData2.Text = Me.txtSendData2.Text + myBcCTemp
+                Me.txtSendData2.Text = Me.txtSendData2.Text + " " + myBcCTemp
             End If
             If intAutoCheckOptionSend2 = 5 Then
                 Dim myLrc As New LRC
@@ -49,7 +49,7 @@ Partial Public Class sendAutoParity
 
                 Dim myLrcTemp As String = myLrc.Lcr(sArray, 0, sArray.Length - 1)
                 If myLrcTemp.Length = 1 Then myLrcTemp = "0" + myLrcTemp
-                Me.txtSendData2.Text = Me.txtSendData2.Text + myLrcTemp
+                Me.txtSendData2.Text = Me.txtSendData2.Text + " " + myLrcTemp
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -88,7 +88,7 @@ Partial Public Class sendAutoParity
                 Dim arratestst() As Byte = CType(stringToHexStrArr(Me.txtSendData3.Text), Byte())
                 Dim myBcCTemp As String = Hex(mybcc.checksum(arratestst, 0, arratestst.Length - 1))
                 If myBcCTemp.Length = 1 Then myBcCTemp = "0" + myBcCTemp
-                Me.txtSendData3.Text = Me.txtSendData3.Text + myBcCTemp
+                Me.txtSendData3.Text = Me.txtSendData3.Text + " " + myBcCTemp
             End If
             If intAutoCheckOptionSend3 = 5 Then
                 Dim myLrc As New LRC
@@ -96,7 +96,7 @@ Partial Public Class sendAutoParity
 
                 Dim myLrcTemp As String = myLrc.Lcr(sArray, 0, sArray.Length - 1)
                 If myLrcTemp.Length = 1 Then myLrcTemp = "0" + myLrcTemp
-                Me.txtSendData3.Text = Me.txtSendData3.Text + myLrcTemp
+                Me.txtSendData3.Text = Me.txtSendData3.Text + " " + myLrcTemp
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message)

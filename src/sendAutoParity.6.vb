@@ -214,9 +214,9 @@ Partial Public Class sendAutoParity
     Private Sub SaveDisplayDatasNow(ByVal str As String, ByVal strPath As String)
 
         Try
-            Dim sw As StreamWriter = New StreamWriter(strPath, False)
-            sw.WriteLine(str)
-            sw.Close()
+            Using sw As StreamWriter = New StreamWriter(strPath, False)
+                sw.WriteLine(str)
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try

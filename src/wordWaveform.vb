@@ -329,29 +329,21 @@ Public Class wordWaveform
 
     Private Sub btnResetChart_Click(sender As Object, e As EventArgs) Handles btnResetChart.Click
         Dim xInterval As Int16
-        If txtXInterval.Text.Length > 0 Then
-            ' The text is converted implicitly. A value above 32767 overflows Int16 and throws.
-            xInterval = txtXInterval.Text
-        Else
+        ' A box that is empty or holds no number of its type (such as 40000 for an Int16, or
+        ' pasted letters) falls back to the same defaults the designer shows.
+        If Int16.TryParse(txtXInterval.Text, xInterval) = False Then
             xInterval = 10
         End If
         Dim yInterval As Int16
-        If txtYInterval.Text.Length > 0 Then
-            yInterval = txtYInterval.Text
-        Else
+        If Int16.TryParse(txtYInterval.Text, yInterval) = False Then
             yInterval = 10
         End If
         Dim yWidth As UInt32
-        If txtYWidth.Text.Length > 0 Then
-            ' An empty box falls back to the same defaults the designer shows.
-            yWidth = txtYWidth.Text
-        Else
+        If UInt32.TryParse(txtYWidth.Text, yWidth) = False Then
             yWidth = 100
         End If
         Dim yMinValue As Int32
-        If txtYMinValue.Text.Length > 0 Then
-            yMinValue = txtYMinValue.Text
-        Else
+        If Int32.TryParse(txtYMinValue.Text, yMinValue) = False Then
             yMinValue = 0
         End If
 

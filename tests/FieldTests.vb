@@ -68,6 +68,10 @@ Public Class FieldTests
                    wave.chxAutoZoom.Checked = False
                    Dim area As ChartArea = wave.Chart1.ChartAreas(0)
                    Assert.Equal({7.0, 3.0, 10.0, 60.0}, {area.AxisX.Interval, area.AxisY.Interval, area.AxisY.Minimum, area.AxisY.Maximum})
+                   ' A value its box's type can't hold falls back to the default, as an empty box does.
+                   wave.txtXInterval.Text = "40000"
+                   wave.btnResetChart.PerformClick()
+                   Assert.Equal(10.0, wave.Chart1.ChartAreas(0).AxisX.Interval)
                    Assert.Equal("字段波形", wave.Chart1.Titles(0).Text)
                    wave.chxAutoZoom.Checked = True
                    Assert.True(Double.IsNaN(wave.Chart1.ChartAreas(0).AxisY.Maximum))

@@ -140,6 +140,17 @@ Public Class SerialTests
                        f.chxAutoAdd1.Checked = False
                        f.rdbAddCycle1.Checked = True
                        f.rabAutoAddLH.Checked = True
+                       ' Area 2, switched to text after its auto-add was ticked, increments its own
+                       ' text, not area 1's last frame.
+                       f.chxHexSend2.Checked = True
+                       f.txtSendData2.Text = "12"
+                       f.txtAutoAddByteNum2.Text = "1"
+                       f.txtAutoAddValue2.Text = "1"
+                       f.chxAutoAdd2.Checked = True
+                       f.chxHexSend2.Checked = False
+                       Ui.Click(f.btnSendData2)
+                       f.chxAutoAdd2.Checked = False
+                       Assert.Equal("13", f.txtSendData2.Text)
                    End Using
                End Sub)
     End Sub

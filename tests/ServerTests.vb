@@ -87,7 +87,11 @@ Public Class ServerTests
                    Assert.Equal("创建服务器", f.btnTcpUdpStart.Text)
                    Dim rebind As New TcpListener(IPAddress.Loopback, port)
                    rebind.Start()
+                   ' With the port taken, the failed bind is reported.
+                   Dim boxes As List(Of String) = Ui.Answering(DialogResult.OK, Sub() StartServer(f, 1, port))
                    rebind.Stop()
+                   Assert.Equal({"Error|本地服务器IP设置无效"}, boxes)
+                   Ui.Click(f.btnTcpUdpStart)
                End Sub)
     End Sub
 End Class

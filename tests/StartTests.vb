@@ -29,6 +29,12 @@ Public Class StartTests
                        f.ContextMenuStrip1.Close()
                        Assert.Equal(data & c.Item2, f.txtSendData1.Text)
                    Next
+                   ' A sum whose low byte is zero gives the LRC byte 00.
+                   f.txtSendData1.Text = "01 FF"
+                   Ui.RightClick(f.txtSendData1)
+                   f.LRC单字节ToolStripMenuItem.PerformClick()
+                   f.ContextMenuStrip1.Close()
+                   Assert.Equal("01 FF 00", f.txtSendData1.Text)
                    f.rabtnParityLowByte.Checked = True
                End Sub)
     End Sub
