@@ -78,7 +78,8 @@ Partial Public Class sendAutoParity
                                     txtDisplay.SelectionStart = intAutoFind - 1
                                     txtDisplay.SelectionLength = txtFilter.Text.Length
                                     txtDisplay.SelectionBackColor = Color.YellowGreen
-                                    intAutoFind += txtFilter.Text.Length
+                                    ' The next search starts right after this match.
+                                    intAutoFind += txtFilter.Text.Length - 1
                                 Else
                                     ' No further match, so jump to the end to leave the loop. The
                                     ' next frame continues from this point.

@@ -358,7 +358,8 @@ Partial Public Class sendAutoParity
                         btnFind.ForeColor = Color.Black
                         intBackColorLoopCount = 0
                 End Select
-                intFindNext += txtFilter.Text.Length
+                ' The next search starts right after this match, so an adjacent one is found too.
+                intFindNext += Math.Max(txtFilter.Text.Length - 1, 0)
             Else
                 ' With no further match, jumping to the end stops the loop and leaves intFindNext
                 ' there. Another click with the same filter then only scans text appended since.
