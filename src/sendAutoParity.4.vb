@@ -757,9 +757,6 @@ Partial Public Class sendAutoParity
                 Dim instance As New LRC
                 Dim Data() As String = Split(txtSendData1.Text, " ")
                 Dim _Cal As String = instance.Lcr(Data, 0, Data.Length - 1)
-                If _Cal.Length = 1 Then
-                    _Cal = "0" + _Cal
-                End If
                 txtSendData1.Text += " " + _Cal
             End If
         Catch ex As Exception

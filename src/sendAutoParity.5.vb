@@ -48,7 +48,6 @@ Partial Public Class sendAutoParity
                 Dim sArray As String() = Split(Me.txtSendData2.Text, " ")
 
                 Dim myLrcTemp As String = myLrc.Lcr(sArray, 0, sArray.Length - 1)
-                If myLrcTemp.Length = 1 Then myLrcTemp = "0" + myLrcTemp
                 Me.txtSendData2.Text = Me.txtSendData2.Text + " " + myLrcTemp
             End If
         Catch ex As Exception
@@ -95,7 +94,6 @@ Partial Public Class sendAutoParity
                 Dim sArray As String() = Split(Me.txtSendData3.Text, " ")
 
                 Dim myLrcTemp As String = myLrc.Lcr(sArray, 0, sArray.Length - 1)
-                If myLrcTemp.Length = 1 Then myLrcTemp = "0" + myLrcTemp
                 Me.txtSendData3.Text = Me.txtSendData3.Text + " " + myLrcTemp
             End If
         Catch ex As Exception
