@@ -1,5 +1,5 @@
 Public Class LRC
-    Function Lcr(ByVal array As String(), ByVal i_start As Integer, ByVal n As Integer) As String
+    Function Lrc(ByVal array As String(), ByVal i_start As Integer, ByVal n As Integer) As String
         Dim i As Integer = i_start
         Dim l As Long
         For i = i_start To n

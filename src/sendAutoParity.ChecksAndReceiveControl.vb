@@ -34,20 +34,20 @@ Partial Public Class sendAutoParity
             If intAutoCheckOptionSend2 = 4 Then '此处有一定几率发送不但，因为在第一次打开“高级设置界面”运算时发生错误，错误原因不知，第二次有可能运行正常
                 '≡根据所选的校验方式，产生对应的校验值
                 Dim mybcc As New BCC
-                Dim arratestst() As Byte = CType(stringToHexStrArr(Me.txtSendData2.Text), Byte())
-                Dim myBcCTemp As String = Hex(mybcc.checksum(arratestst, 0, arratestst.Length - 1))
+                Dim arrBytes() As Byte = CType(stringToHexStrArr(Me.txtSendData2.Text), Byte())
+                Dim myBccTemp As String = Hex(mybcc.checksum(arrBytes, 0, arrBytes.Length - 1))
                 ' A one-digit result is padded, so 5 becomes "05". As with options 0 to 3, a space
                 ' is put in front of it.
-                If myBcCTemp.Length = 1 Then myBcCTemp = "0" + myBcCTemp
-                Me.txtSendData2.Text = Me.txtSendData2.Text + " " + myBcCTemp
+                If myBccTemp.Length = 1 Then myBccTemp = "0" + myBccTemp
+                Me.txtSendData2.Text = Me.txtSendData2.Text + " " + myBccTemp
             End If
             If intAutoCheckOptionSend2 = 5 Then
                 Dim myLrc As New LRC
                 ' The text is split on single spaces without collapsing runs first, so doubled
-                ' spaces pass empty elements to Lcr.
+                ' spaces pass empty elements to Lrc.
                 Dim sArray As String() = Split(Me.txtSendData2.Text, " ")
 
-                Dim myLrcTemp As String = myLrc.Lcr(sArray, 0, sArray.Length - 1)
+                Dim myLrcTemp As String = myLrc.Lrc(sArray, 0, sArray.Length - 1)
                 Me.txtSendData2.Text = Me.txtSendData2.Text + " " + myLrcTemp
             End If
         Catch ex As Exception
@@ -84,16 +84,16 @@ Partial Public Class sendAutoParity
             If intAutoCheckOptionSend3 = 4 Then '此处有一定几率发送不但，因为在第一次打开“高级设置界面”运算时发生错误，错误原因不知，第二次有可能运行正常
                 '≡根据所选的校验方式，产生对应的校验值
                 Dim mybcc As New BCC
-                Dim arratestst() As Byte = CType(stringToHexStrArr(Me.txtSendData3.Text), Byte())
-                Dim myBcCTemp As String = Hex(mybcc.checksum(arratestst, 0, arratestst.Length - 1))
-                If myBcCTemp.Length = 1 Then myBcCTemp = "0" + myBcCTemp
-                Me.txtSendData3.Text = Me.txtSendData3.Text + " " + myBcCTemp
+                Dim arrBytes() As Byte = CType(stringToHexStrArr(Me.txtSendData3.Text), Byte())
+                Dim myBccTemp As String = Hex(mybcc.checksum(arrBytes, 0, arrBytes.Length - 1))
+                If myBccTemp.Length = 1 Then myBccTemp = "0" + myBccTemp
+                Me.txtSendData3.Text = Me.txtSendData3.Text + " " + myBccTemp
             End If
             If intAutoCheckOptionSend3 = 5 Then
                 Dim myLrc As New LRC
                 Dim sArray As String() = Split(Me.txtSendData3.Text, " ")
 
-                Dim myLrcTemp As String = myLrc.Lcr(sArray, 0, sArray.Length - 1)
+                Dim myLrcTemp As String = myLrc.Lrc(sArray, 0, sArray.Length - 1)
                 Me.txtSendData3.Text = Me.txtSendData3.Text + " " + myLrcTemp
             End If
         Catch ex As Exception
@@ -613,70 +613,70 @@ Partial Public Class sendAutoParity
 
     Private Sub linkLabelOther1_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkLabelOther1.LinkClicked
         Try
-            Process.Start(strOhterDefault1)
+            Process.Start(strOtherDefault1)
         Catch ex As Exception
         End Try
     End Sub
 
     Private Sub linkLabelOther2_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkLabelOther2.LinkClicked
         Try
-            Process.Start(strOhterDefault2)
+            Process.Start(strOtherDefault2)
         Catch ex As Exception
         End Try
     End Sub
 
     Private Sub linkLabelOther3_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkLabelOther3.LinkClicked
         Try
-            Process.Start(strOhterDefault3)
+            Process.Start(strOtherDefault3)
         Catch ex As Exception
         End Try
     End Sub
 
     Private Sub linkLabelOther4_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkLabelOther4.LinkClicked
         Try
-            Process.Start(strOhterDefault4)
+            Process.Start(strOtherDefault4)
         Catch ex As Exception
         End Try
     End Sub
 
     Private Sub linkLabelOther5_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkLabelOther5.LinkClicked
         Try
-            Process.Start(strOhterDefault5)
+            Process.Start(strOtherDefault5)
         Catch ex As Exception
         End Try
     End Sub
 
     Private Sub linkLabelOther6_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkLabelOther6.LinkClicked
         Try
-            Process.Start(strOhterDefault6)
+            Process.Start(strOtherDefault6)
         Catch ex As Exception
         End Try
     End Sub
 
     Private Sub linkLabelOther7_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkLabelOther7.LinkClicked
         Try
-            Process.Start(strOhterDefault7)
+            Process.Start(strOtherDefault7)
         Catch ex As Exception
         End Try
     End Sub
 
     Private Sub linkLabelOther8_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkLabelOther8.LinkClicked
         Try
-            Process.Start(strOhterDefault8)
+            Process.Start(strOtherDefault8)
         Catch ex As Exception
         End Try
     End Sub
 
     Private Sub linkLabelOther9_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkLabelOther9.LinkClicked
         Try
-            Process.Start(strOhterDefault9)
+            Process.Start(strOtherDefault9)
         Catch ex As Exception
         End Try
     End Sub
 
     Private Sub linkLabelOther10_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkLabelOther10.LinkClicked
         Try
-            Process.Start(strOhterDefault10)
+            Process.Start(strOtherDefault10)
         Catch ex As Exception
         End Try
     End Sub

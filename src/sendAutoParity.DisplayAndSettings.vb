@@ -11,7 +11,7 @@ Partial Public Class sendAutoParity
         If boolUdpConnectSuccess Then clientListUpdate()
 
         ' Analysis runs only while the button reads "暂停分析", which means analysis is active. It
-        ' also needs display option 6, the index that CommPortStup selects.
+        ' also needs display option 6, the index that CommPortSetup selects.
         If chxWord1.Checked = True And btnPauseWordAn.Text = "暂停分析" And cbxDisplayOption.SelectedIndex = 6 Then
             ' WordsAnalysis uses intXYSeries to choose the chart series, so it must be set before
             ' each call.
@@ -40,11 +40,11 @@ Partial Public Class sendAutoParity
                 Dim strDisplayBoxTransfered As String
 
                 If txtFilter.TextLength = 0 And udpIpportFilter = Nothing Then
-                    strDisplayBoxTransfered = strDiaplayFormatRx(strDisplayDateTimeFormat) + strData
+                    strDisplayBoxTransfered = strDisplayFormatRx(strDisplayDateTimeFormat) + strData
                     txtDisplayPrintf(strDisplayBoxTransfered)
-                    If txtDisplay2.boolHexAsciiBothDisplay Then txtDisplay2.TextBox1.AppendText(strDiaplayFormatRx(strDisplayDateTimeFormat) + strData2)
+                    If txtDisplay2.boolHexAsciiBothDisplay Then txtDisplay2.TextBox1.AppendText(strDisplayFormatRx(strDisplayDateTimeFormat) + strData2)
 
-                    If btnSave.Text = "停止保存" Then SaveDisplayDatas(strDiaplayFormatRx(strDisplayDateTimeFormat) + strData, txtDisplaySavePath.Text)
+                    If btnSave.Text = "停止保存" Then SaveDisplayDatas(strDisplayFormatRx(strDisplayDateTimeFormat) + strData, txtDisplaySavePath.Text)
                     Me.txtDisplay.SelectionStart = displayLastLong
                     Me.txtDisplay.SelectionLength = txtDisplay.Text.Length - displayLastLong
                     Me.txtDisplay.SelectionColor = Color.Blue
@@ -58,11 +58,11 @@ Partial Public Class sendAutoParity
                     If strData.ToUpper.Contains(txtFilter.Text.ToUpper) Then
 
 
-                        strDisplayBoxTransfered = strDiaplayFormatRx(strDisplayDateTimeFormat) + strData
+                        strDisplayBoxTransfered = strDisplayFormatRx(strDisplayDateTimeFormat) + strData
                         txtDisplayPrintf(strDisplayBoxTransfered)
-                        If txtDisplay2.boolHexAsciiBothDisplay Then txtDisplay2.TextBox1.AppendText(strDiaplayFormatRx(strDisplayDateTimeFormat) + strData2)
+                        If txtDisplay2.boolHexAsciiBothDisplay Then txtDisplay2.TextBox1.AppendText(strDisplayFormatRx(strDisplayDateTimeFormat) + strData2)
 
-                        If btnSave.Text = "停止保存" Then SaveDisplayDatas(strDiaplayFormatRx(strDisplayDateTimeFormat) + strData, txtDisplaySavePath.Text)
+                        If btnSave.Text = "停止保存" Then SaveDisplayDatas(strDisplayFormatRx(strDisplayDateTimeFormat) + strData, txtDisplaySavePath.Text)
                         Me.txtDisplay.SelectionStart = displayLastLong
                         Me.txtDisplay.SelectionLength = txtDisplay.Text.Length - displayLastLong
                         Me.txtDisplay.SelectionColor = Color.Blue
@@ -202,11 +202,11 @@ Partial Public Class sendAutoParity
                     txtAnLogInf.AppendText(intLineNumPrintf.ToString & ":" & "结果转换为十六进制" & strWord3 & vbCrLf)
 
                     strWord4 = Nothing
-                    Dim intPngfei As Long
+                    Dim lngFieldValue As Long
                     ' More than 8 bytes gives more than 16 hex digits, which does not fit in a
                     ' Long. The conversion throws and ends in the Catch below.
-                    intPngfei = "&H" & strWord2
-                    strWord4 = intPngfei.ToString
+                    lngFieldValue = "&H" & strWord2
+                    strWord4 = lngFieldValue.ToString
                     intLineNumPrintf += 1
                     txtAnLogInf.AppendText(intLineNumPrintf.ToString & ":" & "结果转换为整数" & strWord4 & vbCrLf)
 
@@ -274,11 +274,11 @@ Partial Public Class sendAutoParity
     End Sub
 
 
-    Private Sub CommPortStup()
+    Private Sub CommPortSetup()
         boolFirstLoad = True
         Dim port As String()
         Dim i As Integer
-        port = GetAvaliableSerialPorts()
+        port = GetAvailableSerialPorts()
 
         cbxComName.Items.Clear()
         For i = 0 To port.Length - 1
@@ -499,7 +499,7 @@ Partial Public Class sendAutoParity
         ' The frame-processing thread starts before the port and settings are set up.
         th1.Start()  '启动自动处理数据帧的线程
         Try
-            Call CommPortStup()
+            Call CommPortSetup()
 
         Catch ex As Exception
 
@@ -584,7 +584,7 @@ Partial Public Class sendAutoParity
     End Sub
 
 
-    Public Function GetAvaliableSerialPorts() As String()
+    Public Function GetAvailableSerialPorts() As String()
         Dim ports As String()
         ports = SerialPort.GetPortNames
         ' Names are sorted as strings, so COM10 comes before COM2.

@@ -47,11 +47,11 @@ Partial Public Class sendAutoParity
     Private Sub upDate3(ByVal strDatas As String)
         Try
             linkLabelOther1.Text = strFindKeyWord(strDatas, strOtherKeyWord1)
-            strOhterDefault1 = strFindKeyWord(strDatas, strLinkKeyWord1)
+            strOtherDefault1 = strFindKeyWord(strDatas, strLinkKeyWord1)
             linkLabelOther1.LinkColor = Color.White
         Catch ex As Exception
             linkLabelOther1.Text = ""
-            strOhterDefault1 = "http://www.serialtool.example/"
+            strOtherDefault1 = "http://www.serialtool.example/"
         End Try
 
     End Sub
@@ -59,11 +59,11 @@ Partial Public Class sendAutoParity
     Private Sub upDate4(ByVal strDatas As String)
         Try
             linkLabelOther2.Text = strFindKeyWord(strDatas, strOtherKeyWord2)
-            strOhterDefault2 = strFindKeyWord(strDatas, strLinkKeyWord2)
+            strOtherDefault2 = strFindKeyWord(strDatas, strLinkKeyWord2)
             linkLabelOther2.LinkColor = Color.White
         Catch ex As Exception
             linkLabelOther2.Text = ""
-            strOhterDefault2 = "http://www.serialtool.example/"
+            strOtherDefault2 = "http://www.serialtool.example/"
         End Try
 
     End Sub
@@ -71,11 +71,11 @@ Partial Public Class sendAutoParity
     Private Sub upDate5(ByVal strDatas As String)
         Try
             linkLabelOther3.Text = strFindKeyWord(strDatas, strOtherKeyWord3)
-            strOhterDefault3 = strFindKeyWord(strDatas, strLinkKeyWord3)
+            strOtherDefault3 = strFindKeyWord(strDatas, strLinkKeyWord3)
             linkLabelOther3.LinkColor = Color.White
         Catch ex As Exception
             linkLabelOther3.Text = "串口工具定制更新联系作者"
-            strOhterDefault3 = "http://www.serialtool.example/"
+            strOtherDefault3 = "http://www.serialtool.example/"
         End Try
 
     End Sub
@@ -83,11 +83,11 @@ Partial Public Class sendAutoParity
     Private Sub upDate6(ByVal strDatas As String)
         Try
             linkLabelOther4.Text = strFindKeyWord(strDatas, strOtherKeyWord4)
-            strOhterDefault4 = strFindKeyWord(strDatas, strLinkKeyWord4)
+            strOtherDefault4 = strFindKeyWord(strDatas, strLinkKeyWord4)
             linkLabelOther4.LinkColor = Color.White
         Catch ex As Exception
             linkLabelOther4.Text = ""
-            strOhterDefault4 = "http://www.serialtool.example/"
+            strOtherDefault4 = "http://www.serialtool.example/"
         End Try
 
     End Sub
@@ -95,33 +95,33 @@ Partial Public Class sendAutoParity
     Private Sub upDate7(ByVal strDatas As String)
         Try
             linkLabelOther5.Text = strFindKeyWord(strDatas, strOtherKeyWord5)
-            strOhterDefault5 = strFindKeyWord(strDatas, strLinkKeyWord5)
+            strOtherDefault5 = strFindKeyWord(strDatas, strLinkKeyWord5)
             linkLabelOther5.LinkColor = Color.White
         Catch ex As Exception
             linkLabelOther5.Text = ""
-            strOhterDefault5 = "http://www.serialtool.example/"
+            strOtherDefault5 = "http://www.serialtool.example/"
         End Try
 
     End Sub
     Private Sub upDate8(ByVal strDatas As String)
         Try
             linkLabelOther6.Text = strFindKeyWord(strDatas, strOtherKeyWord6)
-            strOhterDefault6 = strFindKeyWord(strDatas, strLinkKeyWord6)
+            strOtherDefault6 = strFindKeyWord(strDatas, strLinkKeyWord6)
             linkLabelOther6.LinkColor = Color.White
         Catch ex As Exception
             linkLabelOther6.Text = ""
-            strOhterDefault6 = "http://www.serialtool.example/"
+            strOtherDefault6 = "http://www.serialtool.example/"
         End Try
 
     End Sub
     Private Sub upDate9(ByVal strDatas As String)
         Try
             linkLabelOther7.Text = strFindKeyWord(strDatas, strOtherKeyWord7)
-            strOhterDefault7 = strFindKeyWord(strDatas, strLinkKeyWord7)
+            strOtherDefault7 = strFindKeyWord(strDatas, strLinkKeyWord7)
             linkLabelOther7.LinkColor = Color.White
         Catch ex As Exception
             linkLabelOther7.Text = ""
-            strOhterDefault7 = "http://www.serialtool.example/"
+            strOtherDefault7 = "http://www.serialtool.example/"
         End Try
 
     End Sub
@@ -129,33 +129,33 @@ Partial Public Class sendAutoParity
     Private Sub upDate10(ByVal strDatas As String)
         Try
             linkLabelOther8.Text = strFindKeyWord(strDatas, strOtherKeyWord8)
-            strOhterDefault8 = strFindKeyWord(strDatas, strLinkKeyWord8)
+            strOtherDefault8 = strFindKeyWord(strDatas, strLinkKeyWord8)
             linkLabelOther8.LinkColor = Color.White
         Catch ex As Exception
             linkLabelOther8.Text = ""
-            strOhterDefault8 = "http://www.serialtool.example/"
+            strOtherDefault8 = "http://www.serialtool.example/"
         End Try
 
     End Sub
     Private Sub upDate11(ByVal strDatas As String)
         Try
             linkLabelOther9.Text = strFindKeyWord(strDatas, strOtherKeyWord9)
-            strOhterDefault9 = strFindKeyWord(strDatas, strLinkKeyWord9)
+            strOtherDefault9 = strFindKeyWord(strDatas, strLinkKeyWord9)
             linkLabelOther9.LinkColor = Color.White
         Catch ex As Exception
             linkLabelOther9.Text = ""
-            strOhterDefault9 = "http://www.serialtool.example/"
+            strOtherDefault9 = "http://www.serialtool.example/"
         End Try
 
     End Sub
     Private Sub upDate12(ByVal strDatas As String)
         Try
             linkLabelOther10.Text = strFindKeyWord(strDatas, strOtherKeyWord10)
-            strOhterDefault10 = strFindKeyWord(strDatas, strLinkKeyWord10)
+            strOtherDefault10 = strFindKeyWord(strDatas, strLinkKeyWord10)
             linkLabelOther10.LinkColor = Color.White
         Catch ex As Exception
             linkLabelOther10.Text = ""
-            strOhterDefault10 = "http://www.serialtool.example/"
+            strOtherDefault10 = "http://www.serialtool.example/"
         End Try
 
     End Sub
@@ -164,14 +164,14 @@ Partial Public Class sendAutoParity
     ''' gets one entry.
     ''' </summary>
     Private Sub upDate13(ByVal strDatas As String)
-        Dim strOhter41 As String
+        Dim strNotes As String
         Try
-            strOhter41 = strFindKeyWord(strDatas, strOtherKeyWord11)
+            strNotes = strFindKeyWord(strDatas, strOtherKeyWord11)
 
-            txtDisplayPrintf(strOhter41)
+            txtDisplayPrintf(strNotes)
         Catch ex As Exception
-            strOhter41 = Date.Now.ToString("yyyy-MM-dd HH:mm:ss") + vbCrLf
-            txtDisplayPrintf(strOhter41)
+            strNotes = Date.Now.ToString("yyyy-MM-dd HH:mm:ss") + vbCrLf
+            txtDisplayPrintf(strNotes)
 
         End Try
 
@@ -243,7 +243,7 @@ Partial Public Class sendAutoParity
     End Sub
 
     Private Sub Button2_Click_1(sender As System.Object, e As System.EventArgs)
-        Process.Start(strOhterDefault5)
+        Process.Start(strOtherDefault5)
     End Sub
 
     Private Sub txtAutoAddByteNum2_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txtAutoAddByteNum2.KeyPress

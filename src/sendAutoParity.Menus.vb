@@ -477,7 +477,7 @@ Partial Public Class sendAutoParity
                 ' from stringToHexStrArr. The box must therefore hold bytes separated by exactly
                 ' one space, because doubled or trailing spaces produce empty tokens.
                 stringArr = Split(txtSendData1.Text, " ")
-                resultLrc = objLrc.Lcr(stringArr, 0, stringArr.Length - 1)
+                resultLrc = objLrc.Lrc(stringArr, 0, stringArr.Length - 1)
                 txtSendData1.Text = txtSendData1.Text + resultLrc
             Else
                 MessageBox.Show("只有选择十六进制时才能进行此操作")
@@ -489,7 +489,7 @@ Partial Public Class sendAutoParity
                 Dim stringArr2() As String
                 Dim resultLrc2 As String
                 stringArr2 = Split(txtSendData2.Text, " ")
-                resultLrc2 = objLrc2.Lcr(stringArr2, 0, stringArr2.Length - 1)
+                resultLrc2 = objLrc2.Lrc(stringArr2, 0, stringArr2.Length - 1)
                 txtSendData2.Text = txtSendData2.Text + resultLrc2
             Else
                 MessageBox.Show("只有选择十六进制时才能进行此操作")
@@ -501,7 +501,7 @@ Partial Public Class sendAutoParity
                 Dim stringArr3() As String
                 Dim resultLrc3 As String
                 stringArr3 = Split(txtSendData3.Text, " ")
-                resultLrc3 = objLrc3.Lcr(stringArr3, 0, stringArr3.Length - 1)
+                resultLrc3 = objLrc3.Lrc(stringArr3, 0, stringArr3.Length - 1)
                 txtSendData3.Text = txtSendData3.Text + resultLrc3
             Else
                 MessageBox.Show("只有选择十六进制时才能进行此操作")
@@ -535,12 +535,12 @@ Partial Public Class sendAutoParity
         If strOptionRightClick = "txtSendData1" Then
             If chxHexSend1.Checked = True Then
                 Dim crcCcittObj As New CrcCCITT
-                Dim reusltCrc() As String
+                Dim crcTokens() As String
                 Dim resultCrcStr As String
                 ' Input is split on single spaces here, with the same spacing rule as the LRC
                 ' handler.
-                reusltCrc = Split(txtSendData1.Text, " ")
-                resultCrcStr = crcCcittObj.CRC_CCITT(reusltCrc)
+                crcTokens = Split(txtSendData1.Text, " ")
+                resultCrcStr = crcCcittObj.CRC_CCITT(crcTokens)
                 txtSendData1.Text = txtSendData1.Text + resultCrcStr
             Else
                 MessageBox.Show("只有选择十六进制时才能进行此操作")
@@ -549,10 +549,10 @@ Partial Public Class sendAutoParity
         If strOptionRightClick = "txtSendData2" Then
             If chxHexSend2.Checked = True Then
                 Dim crcCcittObj2 As New CrcCCITT
-                Dim reusltCrc2() As String
+                Dim crcTokens2() As String
                 Dim resultCrcStr2 As String
-                reusltCrc2 = Split(txtSendData2.Text, " ")
-                resultCrcStr2 = crcCcittObj2.CRC_CCITT(reusltCrc2)
+                crcTokens2 = Split(txtSendData2.Text, " ")
+                resultCrcStr2 = crcCcittObj2.CRC_CCITT(crcTokens2)
                 txtSendData2.Text = txtSendData2.Text + resultCrcStr2
             Else
                 MessageBox.Show("只有选择十六进制时才能进行此操作")
@@ -561,10 +561,10 @@ Partial Public Class sendAutoParity
         If strOptionRightClick = "txtSendData3" Then
             If chxHexSend3.Checked = True Then
                 Dim crcCcittObj3 As New CrcCCITT
-                Dim reusltCrc3() As String
+                Dim crcTokens3() As String
                 Dim resultCrcStr3 As String
-                reusltCrc3 = Split(txtSendData3.Text, " ")
-                resultCrcStr3 = crcCcittObj3.CRC_CCITT(reusltCrc3)
+                crcTokens3 = Split(txtSendData3.Text, " ")
+                resultCrcStr3 = crcCcittObj3.CRC_CCITT(crcTokens3)
                 txtSendData3.Text = txtSendData3.Text + resultCrcStr3
                 Return
             Else

@@ -69,34 +69,34 @@ Partial Public Class sendAutoParity
     Dim strWebsiteMoren As String = "http://www.serialtool.example/"
     Dim strOtherKeyWord1 As String = "linkLabelOther1网站名称"
     Dim strLinkKeyWord1 As String = "linkLabelOther1链接"
-    Dim strOhterDefault1 As String = "http://www.serialtool.example/"
+    Dim strOtherDefault1 As String = "http://www.serialtool.example/"
     Dim strOtherKeyWord2 As String = "linkLabelOther2网站名称"
     Dim strLinkKeyWord2 As String = "linkLabelOther2链接"
-    Dim strOhterDefault2 As String = "http://www.serialtool.example/"
+    Dim strOtherDefault2 As String = "http://www.serialtool.example/"
     Dim strOtherKeyWord3 As String = "linkLabelOther3网站名称"
     Dim strLinkKeyWord3 As String = "linkLabelOther3链接"
-    Dim strOhterDefault3 As String = "http://www.serialtool.example/"
+    Dim strOtherDefault3 As String = "http://www.serialtool.example/"
     Dim strOtherKeyWord4 As String = "linkLabelOther4网站名称"
     Dim strLinkKeyWord4 As String = "linkLabelOther4链接"
-    Dim strOhterDefault4 As String = "http://www.serialtool.example/"
+    Dim strOtherDefault4 As String = "http://www.serialtool.example/"
     Dim strOtherKeyWord5 As String = "linkLabelOther5网站名称"
     Dim strLinkKeyWord5 As String = "linkLabelOther5链接"
-    Dim strOhterDefault5 As String = "http://www.serialtool.example/"
+    Dim strOtherDefault5 As String = "http://www.serialtool.example/"
     Dim strOtherKeyWord6 As String = "linkLabelOther6网站名称"
     Dim strLinkKeyWord6 As String = "linkLabelOther6链接"
-    Dim strOhterDefault6 As String = "http://www.serialtool.example/"
+    Dim strOtherDefault6 As String = "http://www.serialtool.example/"
     Dim strOtherKeyWord7 As String = "linkLabelOther7网站名称"
     Dim strLinkKeyWord7 As String = "linkLabelOther7链接"
-    Dim strOhterDefault7 As String = "http://www.serialtool.example/"
+    Dim strOtherDefault7 As String = "http://www.serialtool.example/"
     Dim strOtherKeyWord8 As String = "linkLabelOther8网站名称"
     Dim strLinkKeyWord8 As String = "linkLabelOther8链接"
-    Dim strOhterDefault8 As String = "http://www.serialtool.example/"
+    Dim strOtherDefault8 As String = "http://www.serialtool.example/"
     Dim strOtherKeyWord9 As String = "linkLabelOther9网站名称"
     Dim strLinkKeyWord9 As String = "linkLabelOther9链接"
-    Dim strOhterDefault9 As String = "http://www.serialtool.example/"
+    Dim strOtherDefault9 As String = "http://www.serialtool.example/"
     Dim strOtherKeyWord10 As String = "linkLabelOther10网站名称"
     Dim strLinkKeyWord10 As String = "linkLabelOther10链接"
-    Dim strOhterDefault10 As String = "http://www.serialtool.example/"
+    Dim strOtherDefault10 As String = "http://www.serialtool.example/"
     Dim strOtherKeyWord11 As String = "显示说明"
     Dim th1 As New Thread(AddressOf updateIn)
     Dim ssocketDelegate As New MyDelegate(AddressOf MyStringProcessing)
@@ -548,7 +548,7 @@ Partial Public Class sendAutoParity
     ''' With "only data" checked the prefix is Nothing. "RXD: " is still added when chxReciveSendAdd
     ''' is checked.
     ''' </summary>
-    Private Function strDiaplayFormatRx(ByVal strFormat As String)
+    Private Function strDisplayFormatRx(ByVal strFormat As String)
         Dim strtemp As String = Nothing
         If chxOnlyDataDisplay.Checked Then
             strtemp = Nothing
@@ -566,7 +566,7 @@ Partial Public Class sendAutoParity
     ''' <summary>
     ''' Same rules as the receive prefix, using StrDisPlay3 and "TXD: ".
     ''' </summary>
-    Private Function strDiaplayFormatTx(ByVal strFormat As String)
+    Private Function strDisplayFormatTx(ByVal strFormat As String)
         Dim strtemp As String = Nothing
         If chxOnlyDataDisplay.Checked Then
             strtemp = Nothing
@@ -581,7 +581,7 @@ Partial Public Class sendAutoParity
         Return strtemp
     End Function
 
-    Public Sub MySerialPorts_DataRecived(ByVal sender As Object, ByVal e As SerialDataReceivedEventArgs) Handles MySerialPorts.DataReceived
+    Public Sub MySerialPorts_DataReceived(ByVal sender As Object, ByVal e As SerialDataReceivedEventArgs) Handles MySerialPorts.DataReceived
         Try
             If lblComStatus.ForeColor = Color.Green Then
                 lblComStatus.ForeColor = Color.Orange

@@ -17,7 +17,7 @@ Partial Public Class sendAutoParity
         Catch ex As Exception
         End Try
         ' Ports are listed again on every click so newly plugged adapters show up.
-        comNames = GetAvaliableSerialPorts()
+        comNames = GetAvailableSerialPorts()
         cbxComName.Items.Clear()
         For i As Integer = 0 To comNames.Length - 1
             Me.cbxComName.Items.Add(comNames(i))
@@ -190,7 +190,7 @@ Partial Public Class sendAutoParity
             Dim u2, u3 As UInt64
             Dim result As UInt64
 
-            Dim newSrt As String
+            Dim newStr As String
             StrAutoAddHex = ""
             ' Each pass starts again from strAutoAdd, so only the last pass counts. It removes
             ' every single space, which leaves the hex digits with no separators.
@@ -226,27 +226,27 @@ Partial Public Class sendAutoParity
             ' is read low byte first. For "FF 00 12", byte 1, add 1: 0xFF + 1 + 0x00*256 +
             ' 0x12*65536 = 0x120100, and with a two-byte width the frame becomes "00 01 12".
             result = i1 + i2 + u1 + u2 + u3
-            newSrt = Hex(result).ToString
-            CountAutoAddHex = newSrt.Length
+            newStr = Hex(result).ToString
+            CountAutoAddHex = newStr.Length
             If CountAutoAddHex < 8 Then                                                                '采用32位的计算方式
                 For AutoAddHex As Integer = 1 To 8 - CountAutoAddHex
-                    newSrt = "0" & newSrt
+                    newStr = "0" & newStr
                 Next
             End If
             ' Only the low eight hex digits are kept, so the sum wraps at 32 bits: FFFFFFFF plus 1
             ' gives "100000000", which is cut to "00000000".
-            If newSrt.Length > 8 Then
-                newSrt = newSrt.Substring(newSrt.Length - 8)
+            If newStr.Length > 8 Then
+                newStr = newStr.Substring(newStr.Length - 8)
 
             End If
-            strByte4 = newSrt.Substring(0, 2)
-            strByte3 = newSrt.Substring(2, 2)
-            strByte2 = newSrt.Substring(4, 2)
-            strByte1 = newSrt.Substring(6, 2)
+            strByte4 = newStr.Substring(0, 2)
+            strByte3 = newStr.Substring(2, 2)
+            strByte2 = newStr.Substring(4, 2)
+            strByte1 = newStr.Substring(6, 2)
             ' With a one-byte width the carry is dropped and the tail is kept whole.
             If rdbAddCycle1.Checked Then
 
-                newSrt = strByte1
+                newStr = strByte1
             End If
 
             If rdbAddCycle2.Checked Then
@@ -255,7 +255,7 @@ Partial Public Class sendAutoParity
                 If strAutoAdd.Length > 2 Then
                     strAutoAdd = strAutoAdd.Substring(3, strAutoAdd.Length - 3)
                 End If
-                newSrt = strByte1 + " " + strByte2
+                newStr = strByte1 + " " + strByte2
             End If
 
             If rdbAddCycle3.Checked Then
@@ -265,7 +265,7 @@ Partial Public Class sendAutoParity
                 ElseIf strAutoAdd.Length > 2 Then
                     strAutoAdd = strAutoAdd.Substring(3, strAutoAdd.Length - 3)
                 End If
-                newSrt = strByte1 + " " + strByte2 + " " + strByte3
+                newStr = strByte1 + " " + strByte2 + " " + strByte3
             End If
 
             If rdbAddCycle4.Checked Then
@@ -276,9 +276,9 @@ Partial Public Class sendAutoParity
                 ElseIf strAutoAdd.Length > 2 Then
                     strAutoAdd = strAutoAdd.Substring(3, strAutoAdd.Length - 3)
                 End If
-                newSrt = strByte1 + " " + strByte2 + " " + strByte3 + " " + strByte4
+                newStr = strByte1 + " " + strByte2 + " " + strByte3 + " " + strByte4
             End If
-            strSendStringTemp = strTempSending + newSrt + strAutoAdd
+            strSendStringTemp = strTempSending + newStr + strAutoAdd
         Catch ex As Exception
 
         End Try
@@ -306,7 +306,7 @@ Partial Public Class sendAutoParity
             Dim u2, u3 As UInt64
             Dim result As UInt64
 
-            Dim newSrt As String
+            Dim newStr As String
             StrAutoAddHex = ""
             For AutoTrimString As Integer = strAutoAdd.Length To 1 Step -1
                 StrAutoAddHex = Replace(strAutoAdd, Space(AutoTrimString), "")
@@ -337,23 +337,23 @@ Partial Public Class sendAutoParity
             ' rightmost of the digits built above. For "12 00 FF", byte 3, add 1, two bytes wide:
             ' 0xFF + 1 + 0x12*65536 = 0x120100, and the frame becomes "12 01 00".
             result = i1 + i2 + u1 + u2 + u3
-            newSrt = Hex(result).ToString
-            CountAutoAddHex = newSrt.Length
+            newStr = Hex(result).ToString
+            CountAutoAddHex = newStr.Length
             If CountAutoAddHex < 8 Then                                                                '采用32位的计算方式
                 For AutoAddHex As Integer = 1 To 8 - CountAutoAddHex
-                    newSrt = "0" & newSrt
+                    newStr = "0" & newStr
                 Next
             End If
-            If newSrt.Length > 8 Then
-                newSrt = newSrt.Substring(newSrt.Length - 8)
+            If newStr.Length > 8 Then
+                newStr = newStr.Substring(newStr.Length - 8)
 
             End If
-            strByte4 = newSrt.Substring(0, 2)
-            strByte3 = newSrt.Substring(2, 2)
-            strByte2 = newSrt.Substring(4, 2)
-            strByte1 = newSrt.Substring(6, 2)
+            strByte4 = newStr.Substring(0, 2)
+            strByte3 = newStr.Substring(2, 2)
+            strByte2 = newStr.Substring(4, 2)
+            strByte1 = newStr.Substring(6, 2)
             If rdbAddCycle1.Checked Then
-                newSrt = strByte1
+                newStr = strByte1
                 ' From here on AutoAddByteStar holds the field width in bytes. That width, not a
                 ' character offset, is what intStartByte1 to intStartByte3 receive.
                 AutoAddByteStar = 1
@@ -366,7 +366,7 @@ Partial Public Class sendAutoParity
                 If strTempSending.Length > 2 Then
                     strTempSending = strTempSending.Substring(0, strTempSending.Length - 3)
                 End If
-                newSrt = strByte2 + " " + strByte1
+                newStr = strByte2 + " " + strByte1
                 AutoAddByteStar = 2
             End If
 
@@ -376,7 +376,7 @@ Partial Public Class sendAutoParity
                 ElseIf strTempSending.Length > 2 Then
                     strTempSending = strTempSending.Substring(0, strTempSending.Length - 3)
                 End If
-                newSrt = strByte3 + " " + strByte2 + " " + strByte1
+                newStr = strByte3 + " " + strByte2 + " " + strByte1
                 AutoAddByteStar = 3
             End If
 
@@ -388,10 +388,10 @@ Partial Public Class sendAutoParity
                 ElseIf strTempSending.Length > 2 Then
                     strTempSending = strTempSending.Substring(0, strTempSending.Length - 3)
                 End If
-                newSrt = strByte4 + " " + strByte3 + " " + strByte2 + " " + strByte1
+                newStr = strByte4 + " " + strByte3 + " " + strByte2 + " " + strByte1
                 AutoAddByteStar = 4
             End If
-            strSendStringTemp = strTempSending + newSrt + strTempSendingEnd
+            strSendStringTemp = strTempSending + newStr + strTempSendingEnd
 
             If iNum = 1 Then intStartByte1 = AutoAddByteStar
             If iNum = 2 Then intStartByte2 = AutoAddByteStar
@@ -587,11 +587,11 @@ Partial Public Class sendAutoParity
                             '将发送内容显示到屏上
                             If btnPauseDisplay.Text = "暂停显示" And chxSendDisplay.Checked Then
                                 ' The echo shows the text as typed, not the parsed bytes.
-                                Dim strTemp As String = strDiaplayFormatTx(strDisplayDateTimeFormat) + strSendString + " "
+                                Dim strTemp As String = strDisplayFormatTx(strDisplayDateTimeFormat) + strSendString + " "
                                 txtDisplayPrintf(strTemp)
 
                                 If btnSave.Text = "停止保存" Then
-                                    SaveDisplayDatas(strDiaplayFormatTx(strDisplayDateTimeFormat) + strSendString + " ", txtDisplaySavePath.Text)
+                                    SaveDisplayDatas(strDisplayFormatTx(strDisplayDateTimeFormat) + strSendString + " ", txtDisplaySavePath.Text)
                                 End If
                             End If
 
@@ -628,11 +628,11 @@ Partial Public Class sendAutoParity
                     intSendBytesCount += BytesDataAscii.Length
 
                     If btnPauseDisplay.Text = "暂停显示" And chxSendDisplay.Checked Then
-                        Dim strTemp1 As String = strDiaplayFormatTx(strDisplayDateTimeFormat) + strTemp + " "
+                        Dim strTemp1 As String = strDisplayFormatTx(strDisplayDateTimeFormat) + strTemp + " "
                         txtDisplayPrintf(strTemp1)
 
                         If btnSave.Text = "停止保存" Then
-                            SaveDisplayDatas(strDiaplayFormatTx(strDisplayDateTimeFormat) + strTemp + " ", txtDisplaySavePath.Text)
+                            SaveDisplayDatas(strDisplayFormatTx(strDisplayDateTimeFormat) + strTemp + " ", txtDisplaySavePath.Text)
                         End If
                     End If
 
@@ -744,20 +744,20 @@ Partial Public Class sendAutoParity
             End If
             If intAutoCheckOptionSend1 = 4 Then
                 Dim instance As New BCC
-                Dim DatabyteS() As Byte = CType(stringToHexStrArr(txtSendData1.Text), Byte())
-                Dim _Cal As String = Hex(instance.checksum(DatabyteS, 0, DatabyteS.Length - 1))
+                Dim arrBytes() As Byte = CType(stringToHexStrArr(txtSendData1.Text), Byte())
+                Dim strCheck As String = Hex(instance.checksum(arrBytes, 0, arrBytes.Length - 1))
                 ' A single hex digit is padded to two so the checksum keeps the two-digit byte
                 ' format.
-                If _Cal.Length = 1 Then
-                    _Cal = "0" + _Cal
+                If strCheck.Length = 1 Then
+                    strCheck = "0" + strCheck
                 End If
-                txtSendData1.Text += " " + _Cal
+                txtSendData1.Text += " " + strCheck
             End If
             If intAutoCheckOptionSend1 = 5 Then
                 Dim instance As New LRC
                 Dim Data() As String = Split(txtSendData1.Text, " ")
-                Dim _Cal As String = instance.Lcr(Data, 0, Data.Length - 1)
-                txtSendData1.Text += " " + _Cal
+                Dim strCheck As String = instance.Lrc(Data, 0, Data.Length - 1)
+                txtSendData1.Text += " " + strCheck
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message)

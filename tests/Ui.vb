@@ -103,7 +103,7 @@ Public Module Ui
 
     ''' <summary>Raises the serial receive handler from a worker thread, as the port's own thread would.</summary>
     Public Sub RaiseSerialReceive(ByVal f As sendAutoParity)
-        Dim worker As New Thread(Sub() f.MySerialPorts_DataRecived(Nothing, Nothing))
+        Dim worker As New Thread(Sub() f.MySerialPorts_DataReceived(Nothing, Nothing))
         worker.Start()
         WaitFor(Function() Not worker.IsAlive)
     End Sub
