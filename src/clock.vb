@@ -81,7 +81,7 @@ Public Class clock
         End If
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         btnCount.Text = "开始"
         lblStartTime.Text = "00:00:00(000)"
         Label4.Text = "00:00:00(000)"

@@ -367,7 +367,7 @@ Partial Public Class sendAutoParity
         Loop
     End Sub
 
-    Private Sub btnSave_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.Click
+    Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.Click
         ' The caption is also the save state here. The path box is locked while saving so the log
         ' file name cannot change mid-recording.
         If btnSave.Text = "保存数据" Then

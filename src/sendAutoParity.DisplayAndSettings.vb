@@ -421,7 +421,7 @@ Partial Public Class sendAutoParity
         End Try
     End Sub
 
-    Private Sub FormSerialPort_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub sendAutoParity_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         If e.Control = True And e.KeyCode = Keys.D1 Then
 
             ' Ctrl+1 to Ctrl+3 send only when the port is open or UDP sending is checked.
@@ -495,7 +495,7 @@ Partial Public Class sendAutoParity
 
     End Sub
 
-    Private Sub FormSerialPort_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub sendAutoParity_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The frame-processing thread starts before the port and settings are set up.
         th1.Start()  '启动自动处理数据帧的线程
         Try
@@ -541,7 +541,7 @@ Partial Public Class sendAutoParity
         End Try
 
     End Sub
-    Private Sub FormSerialPort_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub sendAutoParity_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         ' Hidden first, so the window disappears while the settings are written.
         Me.Hide()
         ' MySettingSave empties the file before writing. Calling it after the other two saves

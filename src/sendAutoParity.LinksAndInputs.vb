@@ -227,7 +227,7 @@ Partial Public Class sendAutoParity
     ''' The button's BackColor holds the on-top state, with Yellow meaning off. Any other starting
     ''' colour makes the first click turn it off.
     ''' </summary>
-    Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles btnTopMost.Click
+    Private Sub btnTopMost_Click(sender As System.Object, e As System.EventArgs) Handles btnTopMost.Click
         If (btnTopMost.BackColor = System.Drawing.Color.Yellow) Then
 
             Me.TopMost = True
