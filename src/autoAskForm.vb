@@ -22,17 +22,16 @@ Public Class autoAskForm
     End Sub
 
     Sub autoAskFormConfigSave(ByVal path As String)
-        Dim strSaveName As String, strTemp As String
+        Dim strTemp As String
         Dim i As Integer
         Try
-            strSaveName = path
-            sendAutoParity.SaveDisplayDatas("自动应答行数:=" & labNum.Text & ":=" & "End", strSaveName)
+            sendAutoParity.SaveDisplayDatas("自动应答行数:=" & labNum.Text & ":=" & "End", path)
             ' labNum is used as the row count, so add and delete must keep it equal to RowCount.
             For i = 0 To labNum.Text - 1
                 ' Fields are written in cell order 1 to 5 and read back by the same indices. Cell
                 ' text must not contain ":=", or the fields shift on load.
                 strTemp = "自动应答" & (i + 1).ToString & ":=" & Me.DataGridView1.Rows(i).Cells(1).EditedFormattedValue.ToString & ":=" & Me.DataGridView1.Rows(i).Cells(2).EditedFormattedValue.ToString & ":=" & Me.DataGridView1.Rows(i).Cells(3).EditedFormattedValue.ToString & ":=" & Me.DataGridView1.Rows(i).Cells(4).EditedFormattedValue.ToString & ":=" & Me.DataGridView1.Rows(i).Cells(5).EditedFormattedValue.ToString
-                sendAutoParity.SaveDisplayDatas(strTemp & ":=" & "End", strSaveName)
+                sendAutoParity.SaveDisplayDatas(strTemp & ":=" & "End", path)
             Next
         Catch ex As Exception
 
@@ -86,7 +85,6 @@ Public Class autoAskForm
     End Sub
     Sub AutoAskFunction(ByVal strDataContent As String)
         Dim i As Integer
-        Dim m As Integer
         For i = 0 To labNum.Text - 1
 
             ' A rule fires only when it is enabled and its match text is not empty.

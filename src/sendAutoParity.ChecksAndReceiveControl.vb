@@ -34,7 +34,7 @@ Partial Public Class sendAutoParity
             If intAutoCheckOptionSend2 = 4 Then '此处有一定几率发送不但，因为在第一次打开“高级设置界面”运算时发生错误，错误原因不知，第二次有可能运行正常
                 '≡根据所选的校验方式，产生对应的校验值
                 Dim mybcc As New BCC
-                Dim arrBytes() As Byte = CType(stringToHexStrArr(Me.txtSendData2.Text), Byte())
+                Dim arrBytes() As Byte = stringToHexStrArr(Me.txtSendData2.Text)
                 Dim myBccTemp As String = Hex(mybcc.checksum(arrBytes, 0, arrBytes.Length - 1))
                 ' A one-digit result is padded, so 5 becomes "05". As with options 0 to 3, a space
                 ' is put in front of it.
@@ -84,7 +84,7 @@ Partial Public Class sendAutoParity
             If intAutoCheckOptionSend3 = 4 Then '此处有一定几率发送不但，因为在第一次打开“高级设置界面”运算时发生错误，错误原因不知，第二次有可能运行正常
                 '≡根据所选的校验方式，产生对应的校验值
                 Dim mybcc As New BCC
-                Dim arrBytes() As Byte = CType(stringToHexStrArr(Me.txtSendData3.Text), Byte())
+                Dim arrBytes() As Byte = stringToHexStrArr(Me.txtSendData3.Text)
                 Dim myBccTemp As String = Hex(mybcc.checksum(arrBytes, 0, arrBytes.Length - 1))
                 If myBccTemp.Length = 1 Then myBccTemp = "0" + myBccTemp
                 Me.txtSendData3.Text = Me.txtSendData3.Text + " " + myBccTemp
@@ -108,8 +108,8 @@ Partial Public Class sendAutoParity
         If str.Length > 0 Then
             If boolHexSelectFlag Then
                 Dim myCrc As New myCrc8
-                Dim arrBytes() As Byte = CType(stringToHexStrArr(str), Byte())
-                Dim strCrc As String = Hex(myCrc.CRC8(arrBytes)).ToString()
+                Dim arrBytes() As Byte = stringToHexStrArr(str)
+                Dim strCrc As String = Hex(myCrc.CRC8(arrBytes))
                 If strCrc.Length = 1 Then strCrc = "0" + strCrc
                 Return " " + strCrc
             Else
@@ -126,10 +126,10 @@ Partial Public Class sendAutoParity
         If str.Length > 0 Then
             If boolHexSelectFlag Then
                 Dim myCrc As New myCrc16ModBus
-                Dim arrBytes() As Byte = CType(stringToHexStrArr(str), Byte())
+                Dim arrBytes() As Byte = stringToHexStrArr(str)
                 Dim arrCrc() As Byte = myCrc.CRC16MODBUS(arrBytes)
-                Dim strCrc1 As String = Hex(arrCrc(1)).ToString()
-                Dim strCrc0 As String = Hex(arrCrc(0)).ToString()
+                Dim strCrc1 As String = Hex(arrCrc(1))
+                Dim strCrc0 As String = Hex(arrCrc(0))
                 If strCrc1.Length = 1 Then strCrc1 = "0" + strCrc1
                 If strCrc0.Length = 1 Then strCrc0 = "0" + strCrc0
                 strCrc1 = " " + strCrc1
@@ -155,8 +155,8 @@ Partial Public Class sendAutoParity
         If str.Length > 0 Then
             If boolHexSelectFlag Then
                 Dim myCrc As New myCrc32
-                Dim arrBytes() As Byte = CType(stringToHexStrArr(str), Byte())
-                Dim strCrc As String = Hex(myCrc.crc32byt(arrBytes)).ToString()
+                Dim arrBytes() As Byte = stringToHexStrArr(str)
+                Dim strCrc As String = Hex(myCrc.crc32byt(arrBytes))
                 ' The loop runs 8 - Length times, so "1A2B3" becomes "0001A2B3". When Length is
                 ' already 8 it does not run.
                 For i As Integer = 0 To 7 - strCrc.Length '补足8位
@@ -183,9 +183,7 @@ Partial Public Class sendAutoParity
     End Function
 
     'ok在txt中以空格分割的字符串转换成字节数组，并返回字节数组
-    Private Function stringToHexStrArr(strSendString As String)
-        ' There is no declared return type, so the result is Object and callers cast it back to
-        ' Byte() with CType.
+    Private Function stringToHexStrArr(strSendString As String) As Byte()
         Dim MyArray() As String
         '以空格为标志，将各个字符分开  
         For iii As Integer = strSendString.Length To 1 Step -1 '目的是将多个空格替换为一个
@@ -396,7 +394,7 @@ Partial Public Class sendAutoParity
         ' This only stores the chosen path; no file is opened or written here.
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             Try
-                txtDisplaySavePath.Text = SaveFileDialog1.FileName.ToString()
+                txtDisplaySavePath.Text = SaveFileDialog1.FileName
             Catch ex As Exception
                 MessageBox.Show(ex.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
@@ -604,7 +602,7 @@ Partial Public Class sendAutoParity
             ' The prompt appears only when the fetched text contains "最新版本" and the parsed version
             ' is higher. Versions compare as numbers, so 2.5 is newer than 2.4.
             If strDatas.Contains("最新版本") And dblNewVersion > dblCurrentVersion Then
-                If MessageBox.Show("发现新版本,更好体验,是否现在更新？", "更新后不再提示,建议更新", MessageBoxButtons.YesNoCancel).ToString() = "Yes" Then
+                If MessageBox.Show("发现新版本,更好体验,是否现在更新？", "更新后不再提示,建议更新", MessageBoxButtons.YesNoCancel) = DialogResult.Yes Then
                     Process.Start(strMorenWeb)
                 End If
             End If

@@ -135,7 +135,6 @@ Partial Public Class sendAutoParity
             txtAnLogInf.AppendText("****************************" & vbCrLf)
             Dim strWord1 As String
             Dim strWord2 As String
-            Dim strWord3 As String
             Dim strWord4 As String
             Dim intCheckHeader As Integer
             Dim intStartPos As Integer
@@ -196,10 +195,8 @@ Partial Public Class sendAutoParity
                     End If
                     txtAnLogInf.AppendText(",大小端结果" & strWord2 & vbCrLf) '这里解析
 
-                    strWord3 = Nothing
-                    strWord3 = strWord2
                     intLineNumPrintf += 1
-                    txtAnLogInf.AppendText(intLineNumPrintf.ToString & ":" & "结果转换为十六进制" & strWord3 & vbCrLf)
+                    txtAnLogInf.AppendText(intLineNumPrintf.ToString & ":" & "结果转换为十六进制" & strWord2 & vbCrLf)
 
                     strWord4 = Nothing
                     Dim lngFieldValue As Long
@@ -246,11 +243,9 @@ Partial Public Class sendAutoParity
 
     Public Sub SaveDisplayDatas(ByVal str As String, ByVal strP As String)
         Try
-            Dim paths As String
-            paths = strP
             ' The file is opened in append mode and closed on every call. Any error, such as a bad
             ' path, is swallowed and that line is lost without notice.
-            Dim ssWriter As StreamWriter = New StreamWriter(paths, True)
+            Dim ssWriter As StreamWriter = New StreamWriter(strP, True)
             ssWriter.WriteLine(str)
 
             ssWriter.Close()
@@ -313,49 +308,47 @@ Partial Public Class sendAutoParity
     Public Sub MySettingSave(ByVal path As String)
 
         Try
-            Dim pathUsed As String
-            pathUsed = path
             ' Opening with append False empties the file. Every later line is appended by
             ' SaveDisplayDatas in the form "key:=value:=...:=End".
-            Dim sw3 As StreamWriter = New StreamWriter(pathUsed, False)
+            Dim sw3 As StreamWriter = New StreamWriter(path, False)
             sw3.Close()
             Dim str3 As String
             str3 = Nothing
-            SaveDisplayDatas("COM口:=" + cbxComName.Text + ":=" + "End", pathUsed)
-            SaveDisplayDatas("波特率:=" + cbxBoudRate.Text + ":=" + "End", pathUsed)
-            SaveDisplayDatas("数据位:=" + cbxDataBits.Text + ":=" + "End", pathUsed)
-            SaveDisplayDatas("校验位:=" + cbxParityBits.Text + ":=" + "End", pathUsed)
-            SaveDisplayDatas("停止位:=" + cbxStopBits.Text + ":=" + "End", pathUsed)
+            SaveDisplayDatas("COM口:=" + cbxComName.Text + ":=" + "End", path)
+            SaveDisplayDatas("波特率:=" + cbxBoudRate.Text + ":=" + "End", path)
+            SaveDisplayDatas("数据位:=" + cbxDataBits.Text + ":=" + "End", path)
+            SaveDisplayDatas("校验位:=" + cbxParityBits.Text + ":=" + "End", path)
+            SaveDisplayDatas("停止位:=" + cbxStopBits.Text + ":=" + "End", path)
 
 
             ' This line also carries the waveform settings in a fixed order after the auto-wrap
             ' flag.
-            SaveDisplayDatas("自动换行:=" + chxAutoCr.Checked.ToString + ":=" + wordWaveform.txtXInterval.Text + ":=" + wordWaveform.txtYInterval.Text + ":=" + wordWaveform.txtYMinValue.Text + ":=" + wordWaveform.txtYWidth.Text + ":=" + wordWaveform.chxAutoZoom.Checked.ToString + ":=" + wordWaveform.chxClearGrid.Checked.ToString + ":=" + wordWaveform.chkValueAsLable.Checked.ToString + ":=" + "End", pathUsed)
+            SaveDisplayDatas("自动换行:=" + chxAutoCr.Checked.ToString + ":=" + wordWaveform.txtXInterval.Text + ":=" + wordWaveform.txtYInterval.Text + ":=" + wordWaveform.txtYMinValue.Text + ":=" + wordWaveform.txtYWidth.Text + ":=" + wordWaveform.chxAutoZoom.Checked.ToString + ":=" + wordWaveform.chxClearGrid.Checked.ToString + ":=" + wordWaveform.chkValueAsLable.Checked.ToString + ":=" + "End", path)
 
-            SaveDisplayDatas("显示发送:=" + chxSendDisplay.Checked.ToString + ":=" + "End", pathUsed)
-            SaveDisplayDatas("显示时间:=" + chxCloseTime.Checked.ToString + ":=" + "End", pathUsed)
-            SaveDisplayDatas("显示日期:=" + chxCloseDate.Checked.ToString + ":=" + "End", pathUsed)
+            SaveDisplayDatas("显示发送:=" + chxSendDisplay.Checked.ToString + ":=" + "End", path)
+            SaveDisplayDatas("显示时间:=" + chxCloseTime.Checked.ToString + ":=" + "End", path)
+            SaveDisplayDatas("显示日期:=" + chxCloseDate.Checked.ToString + ":=" + "End", path)
 
-            SaveDisplayDatas("仅数据:=" + chxOnlyDataDisplay.Checked.ToString + ":=" + "End", pathUsed)
+            SaveDisplayDatas("仅数据:=" + chxOnlyDataDisplay.Checked.ToString + ":=" + "End", path)
 
-            SaveDisplayDatas("发送1区 十六进制:=" + chxHexSend1.Checked.ToString + ":=" + "End", pathUsed)
-            SaveDisplayDatas("发送1区 发送周期:=" + txtTimerSend1.Text + ":=" + "End", pathUsed)
-            SaveDisplayDatas("发送1区 校验方式:=" + btnParitySum1.Text + ":=" + "End", pathUsed)
-            SaveDisplayDatas("发送1区 发送内容:=" + txtSendData1.Text + ":=" + "End", pathUsed)
-            SaveDisplayDatas("发送1区 起始字节n:=" + txtAutoAddByteNum1.Text + ":=" + "End", pathUsed)
-            SaveDisplayDatas("发送1区 步长值:=" + txtAutoAddValue1.Text + ":=" + "End", pathUsed)
-            SaveDisplayDatas("发送2区 十六进制:=" + chxHexSend2.Checked.ToString + ":=" + "End", pathUsed)
-            SaveDisplayDatas("发送2区 发送周期:=" + txtTimerSend2.Text + ":=" + "End", pathUsed)
-            SaveDisplayDatas("发送2区 校验方式:=" + btnParitySum2.Text + ":=" + "End", pathUsed)
-            SaveDisplayDatas("发送2区 发送内容:=" + txtSendData2.Text + ":=" + "End", pathUsed)
-            SaveDisplayDatas("发送2区 起始字节n:=" + txtAutoAddByteNum2.Text + ":=" + "End", pathUsed)
-            SaveDisplayDatas("发送2区 步长值:=" + txtAutoAddValue2.Text + ":=" + "End", pathUsed)
-            SaveDisplayDatas("发送3区 十六进制:=" + chxHexSend3.Checked.ToString + ":=" + "End", pathUsed)
-            SaveDisplayDatas("发送3区 发送周期:=" + txtTimerSend3.Text + ":=" + "End", pathUsed)
-            SaveDisplayDatas("发送3区 校验方式:=" + btnParitySum3.Text + ":=" + "End", pathUsed)
-            SaveDisplayDatas("发送3区 发送内容:=" + txtSendData3.Text + ":=" + "End", pathUsed)
-            SaveDisplayDatas("发送3区 起始字节n:=" + txtAutoAddByteNum3.Text + ":=" + "End", pathUsed)
-            SaveDisplayDatas("发送3区 步长值:=" + txtAutoAddValue3.Text + ":=" + "End", pathUsed)
+            SaveDisplayDatas("发送1区 十六进制:=" + chxHexSend1.Checked.ToString + ":=" + "End", path)
+            SaveDisplayDatas("发送1区 发送周期:=" + txtTimerSend1.Text + ":=" + "End", path)
+            SaveDisplayDatas("发送1区 校验方式:=" + btnParitySum1.Text + ":=" + "End", path)
+            SaveDisplayDatas("发送1区 发送内容:=" + txtSendData1.Text + ":=" + "End", path)
+            SaveDisplayDatas("发送1区 起始字节n:=" + txtAutoAddByteNum1.Text + ":=" + "End", path)
+            SaveDisplayDatas("发送1区 步长值:=" + txtAutoAddValue1.Text + ":=" + "End", path)
+            SaveDisplayDatas("发送2区 十六进制:=" + chxHexSend2.Checked.ToString + ":=" + "End", path)
+            SaveDisplayDatas("发送2区 发送周期:=" + txtTimerSend2.Text + ":=" + "End", path)
+            SaveDisplayDatas("发送2区 校验方式:=" + btnParitySum2.Text + ":=" + "End", path)
+            SaveDisplayDatas("发送2区 发送内容:=" + txtSendData2.Text + ":=" + "End", path)
+            SaveDisplayDatas("发送2区 起始字节n:=" + txtAutoAddByteNum2.Text + ":=" + "End", path)
+            SaveDisplayDatas("发送2区 步长值:=" + txtAutoAddValue2.Text + ":=" + "End", path)
+            SaveDisplayDatas("发送3区 十六进制:=" + chxHexSend3.Checked.ToString + ":=" + "End", path)
+            SaveDisplayDatas("发送3区 发送周期:=" + txtTimerSend3.Text + ":=" + "End", path)
+            SaveDisplayDatas("发送3区 校验方式:=" + btnParitySum3.Text + ":=" + "End", path)
+            SaveDisplayDatas("发送3区 发送内容:=" + txtSendData3.Text + ":=" + "End", path)
+            SaveDisplayDatas("发送3区 起始字节n:=" + txtAutoAddByteNum3.Text + ":=" + "End", path)
+            SaveDisplayDatas("发送3区 步长值:=" + txtAutoAddValue3.Text + ":=" + "End", path)
 
             ' These fixed strings are the values written to the file. Changing them changes the
             ' saved format.
@@ -366,13 +359,13 @@ Partial Public Class sendAutoParity
             Else
                 str3 = "低高"
             End If
-            SaveDisplayDatas("发送区检验结果:=" + str3 + ":=" + "End", pathUsed)
+            SaveDisplayDatas("发送区检验结果:=" + str3 + ":=" + "End", path)
             If rabAutoAddLH.Checked Then
                 str3 = "底前高后"
             Else
                 str3 = "高前低后"
             End If
-            SaveDisplayDatas("发送区自增周期大小端:=" + str3 + ":=" + "End", pathUsed)
+            SaveDisplayDatas("发送区自增周期大小端:=" + str3 + ":=" + "End", path)
             If rdbAddCycle1.Checked Then
                 str3 = "周期1Byte"
             ElseIf rdbAddCycle2.Checked Then
@@ -382,20 +375,20 @@ Partial Public Class sendAutoParity
             Else
                 str3 = "周期4Byte"
             End If
-            SaveDisplayDatas("发送区自增周期字节:=" + str3 + ":=" + "End", pathUsed)
+            SaveDisplayDatas("发送区自增周期字节:=" + str3 + ":=" + "End", path)
 
-            SaveDisplayDatas("服务器类型:=" + cbxUdpOrTcp.Text + ":=" + "End", pathUsed)
-            SaveDisplayDatas("本地服务器IP地址:=" + cbxServerIp.Text + ":=" + "End", pathUsed)
-            SaveDisplayDatas("本地端口号:=" + cbxPort.Text + ":=" + "End", pathUsed)
+            SaveDisplayDatas("服务器类型:=" + cbxUdpOrTcp.Text + ":=" + "End", path)
+            SaveDisplayDatas("本地服务器IP地址:=" + cbxServerIp.Text + ":=" + "End", path)
+            SaveDisplayDatas("本地端口号:=" + cbxPort.Text + ":=" + "End", path)
 
-            SaveDisplayDatas("接收显示的编码格式和保存路径:=" + cbxDisplayOption.Text + ":=" + txtDisplaySavePath.Text + ":=" + "End", pathUsed)
+            SaveDisplayDatas("接收显示的编码格式和保存路径:=" + cbxDisplayOption.Text + ":=" + txtDisplaySavePath.Text + ":=" + "End", path)
 
-            SaveDisplayDatas("帧过滤关键字和自动清空:=" + txtFilter.Text + ":=" + chxAutoClear.Checked.ToString + ":=" + "End", pathUsed)
+            SaveDisplayDatas("帧过滤关键字和自动清空:=" + txtFilter.Text + ":=" + chxAutoClear.Checked.ToString + ":=" + "End", path)
 
-            SaveDisplayDatas("字段解析过滤帧头CheckeBox:=" + chxFrameHeader.Checked.ToString + ":=" + chxFrameHeader2.Checked.ToString + ":=" + chxFrameHeader3.Checked.ToString + ":=" + "End", pathUsed)
-            SaveDisplayDatas("字段解析过滤帧头内容:=" + txtFrameHeader.Text + ":=" + txtFrameHeader2.Text + ":=" + txtFrameHeader3.Text + ":=" + "End", pathUsed)
-            SaveDisplayDatas("字段解析起始位置:=" + txtWord1StartByte.Text + ":=" + txtWord2StartByte.Text + ":=" + txtWord3StartByte.Text + ":=" + "End", pathUsed)
-            SaveDisplayDatas("字段解析字段长度:=" + txtWord1Step.Text + ":=" + txtWord2Step.Text + ":=" + txtWord3Step.Text + ":=" + "End", pathUsed)
+            SaveDisplayDatas("字段解析过滤帧头CheckeBox:=" + chxFrameHeader.Checked.ToString + ":=" + chxFrameHeader2.Checked.ToString + ":=" + chxFrameHeader3.Checked.ToString + ":=" + "End", path)
+            SaveDisplayDatas("字段解析过滤帧头内容:=" + txtFrameHeader.Text + ":=" + txtFrameHeader2.Text + ":=" + txtFrameHeader3.Text + ":=" + "End", path)
+            SaveDisplayDatas("字段解析起始位置:=" + txtWord1StartByte.Text + ":=" + txtWord2StartByte.Text + ":=" + txtWord3StartByte.Text + ":=" + "End", path)
+            SaveDisplayDatas("字段解析字段长度:=" + txtWord1Step.Text + ":=" + txtWord2Step.Text + ":=" + txtWord3Step.Text + ":=" + "End", path)
             If rdbWord1DaDuan.Checked Then
                 str3 = "大端"
             Else
@@ -414,7 +407,7 @@ Partial Public Class sendAutoParity
                 str3 = str3 + ":=" + "小端"
             End If
 
-            SaveDisplayDatas("字段解析字段大小端:=" + str3 + ":=" + "End", pathUsed)
+            SaveDisplayDatas("字段解析字段大小端:=" + str3 + ":=" + "End", path)
 
         Catch ex2 As Exception
 
@@ -510,7 +503,7 @@ Partial Public Class sendAutoParity
         lblSelectTCPUDP.Text = cbxUdpOrTcp.Text
 
         Dim str3 As String
-        str3 = "猫猫串口网络调试助手V" + strCurrentVersion.ToString + vbCrLf + "1.在原来基础上增加为三个字段解析，波形同时显示" + vbCrLf + "2.自动回复条目增加延时回复..." + vbCrLf + "3.其他细节优化.." + vbCrLf + "4.网友修改建议请务必发送至邮箱，才可以保存建议，下个更新周期会先查看邮件.." + vbCrLf + "5.使用中如有任何疑问或问题，请加QQ群交流:123456789 或发送邮件反馈feedback@mail.example" + vbCrLf + "6.只需了解猫猫串口各项功能，猫猫将会迅速成为你的嵌入式开发好帮手,助你事半功倍." + vbCrLf + vbCrLf
+        str3 = "猫猫串口网络调试助手V" + strCurrentVersion + vbCrLf + "1.在原来基础上增加为三个字段解析，波形同时显示" + vbCrLf + "2.自动回复条目增加延时回复..." + vbCrLf + "3.其他细节优化.." + vbCrLf + "4.网友修改建议请务必发送至邮箱，才可以保存建议，下个更新周期会先查看邮件.." + vbCrLf + "5.使用中如有任何疑问或问题，请加QQ群交流:123456789 或发送邮件反馈feedback@mail.example" + vbCrLf + "6.只需了解猫猫串口各项功能，猫猫将会迅速成为你的嵌入式开发好帮手,助你事半功倍." + vbCrLf + vbCrLf
 
         txtDisplayPrintf(str3)
 

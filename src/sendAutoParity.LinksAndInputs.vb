@@ -194,13 +194,10 @@ Partial Public Class sendAutoParity
 
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
 
-            Dim fileName As String = Nothing
-
             Try
-                fileName = SaveFileDialog1.FileName.ToString()
                 ' Write errors are caught and shown inside SaveDisplayDatasNow, so this Catch only
                 ' sees failures that occur before that call.
-                SaveDisplayDatasNow(txtDisplay.Text, fileName)
+                SaveDisplayDatasNow(txtDisplay.Text, SaveFileDialog1.FileName)
             Catch ex As Exception
                 MessageBox.Show(ex.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
 

@@ -61,9 +61,9 @@ Partial Public Class sendAutoParity
                 ' settings, then the extended-send window, then the auto-reply window. Any
                 ' exception from any of them is discarded, so the success message appears only
                 ' when all three return, and a failure shows nothing at all.
-                Call MySettingSave(SaveFileDialog1.FileName.ToString)
-                moreSendForm.moreSendFormConfigSave(SaveFileDialog1.FileName.ToString)
-                autoAskForm.autoAskFormConfigSave(SaveFileDialog1.FileName.ToString)
+                Call MySettingSave(SaveFileDialog1.FileName)
+                moreSendForm.moreSendFormConfigSave(SaveFileDialog1.FileName)
+                autoAskForm.autoAskFormConfigSave(SaveFileDialog1.FileName)
                 MessageBox.Show("导出配置成功", "提示")
             Catch ex As Exception
             End Try

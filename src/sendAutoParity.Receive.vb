@@ -27,10 +27,10 @@ Partial Public Class sendAutoParity
     Dim boolHexSelectFlag As Boolean = False
     Dim boolFilterFlag As Boolean = False
     Friend intSerialReceiveDelayMs As Integer = 20
-    Dim strReceiveHex As String = CStr(0)
-    Dim strReceiveAscii As String = CStr(0)
-    Dim strReceiveSwitchTemp1 As String = CStr(0)
-    Dim strReceiveSwitchTemp2 As String = CStr(0)
+    Dim strReceiveHex As String = "0"
+    Dim strReceiveAscii As String = "0"
+    Dim strReceiveSwitchTemp1 As String = "0"
+    Dim strReceiveSwitchTemp2 As String = "0"
     Dim uintReceiveBytesCount As ULong = 0
     Dim uintReceiveFramesCount As ULong = 0
     Dim intReceiveBytesNum As Integer = 0

@@ -226,7 +226,7 @@ Partial Public Class sendAutoParity
             ' is read low byte first. For "FF 00 12", byte 1, add 1: 0xFF + 1 + 0x00*256 +
             ' 0x12*65536 = 0x120100, and with a two-byte width the frame becomes "00 01 12".
             result = i1 + i2 + u1 + u2 + u3
-            newStr = Hex(result).ToString
+            newStr = Hex(result)
             CountAutoAddHex = newStr.Length
             If CountAutoAddHex < 8 Then                                                                '采用32位的计算方式
                 For AutoAddHex As Integer = 1 To 8 - CountAutoAddHex
@@ -337,7 +337,7 @@ Partial Public Class sendAutoParity
             ' rightmost of the digits built above. For "12 00 FF", byte 3, add 1, two bytes wide:
             ' 0xFF + 1 + 0x12*65536 = 0x120100, and the frame becomes "12 01 00".
             result = i1 + i2 + u1 + u2 + u3
-            newStr = Hex(result).ToString
+            newStr = Hex(result)
             CountAutoAddHex = newStr.Length
             If CountAutoAddHex < 8 Then                                                                '采用32位的计算方式
                 For AutoAddHex As Integer = 1 To 8 - CountAutoAddHex
@@ -441,9 +441,7 @@ Partial Public Class sendAutoParity
 
                 '发送除去当前校验位
                 If strSendStringTemp.Length > intLenAutoParity1 * 3 Then
-                    Dim strSendTemp As String
-                    strSendTemp = strSendStringTemp.Substring(0, strSendStringTemp.Length - intLenAutoParity1 * 3)
-                    txtSendData1.Text = strSendTemp
+                    txtSendData1.Text = strSendStringTemp.Substring(0, strSendStringTemp.Length - intLenAutoParity1 * 3)
                     sendParity1()
                     ' sendParity1 appends into the text box rather than returning a value, so the
                     ' result is read back from it.
@@ -491,9 +489,7 @@ Partial Public Class sendAutoParity
 
                 '发送除去当前校验位
                 If strSendStringTemp.Length > intLenAutoParity2 * 3 Then
-                    Dim strSendTemp As String
-                    strSendTemp = strSendStringTemp.Substring(0, strSendStringTemp.Length - intLenAutoParity2 * 3)
-                    txtSendData2.Text = strSendTemp
+                    txtSendData2.Text = strSendStringTemp.Substring(0, strSendStringTemp.Length - intLenAutoParity2 * 3)
                     sendParity2()
                     strSendStringTemp = txtSendData2.Text
 
@@ -533,9 +529,7 @@ Partial Public Class sendAutoParity
 
                 '发送除去当前校验位
                 If strSendStringTemp.Length > intLenAutoParity3 * 3 Then
-                    Dim strSendTemp As String
-                    strSendTemp = strSendStringTemp.Substring(0, strSendStringTemp.Length - intLenAutoParity3 * 3)
-                    txtSendData3.Text = strSendTemp
+                    txtSendData3.Text = strSendStringTemp.Substring(0, strSendStringTemp.Length - intLenAutoParity3 * 3)
                     sendParity3()
                     strSendStringTemp = txtSendData3.Text
 
@@ -615,7 +609,6 @@ Partial Public Class sendAutoParity
                         End Try
                     End If
                 Else
-                    Dim strTemp As String = strSendString '将发送内容显示到屏上
                     Dim BytesDataAscii As Byte()
                     ' In GB2312 each Chinese character takes two bytes.
                     BytesDataAscii = Encoding.GetEncoding("GB2312").GetBytes(strSendString)                 '改为GB2312中文编码
@@ -628,11 +621,11 @@ Partial Public Class sendAutoParity
                     intSendBytesCount += BytesDataAscii.Length
 
                     If btnPauseDisplay.Text = "暂停显示" And chxSendDisplay.Checked Then
-                        Dim strTemp1 As String = strDisplayFormatTx(strDisplayDateTimeFormat) + strTemp + " "
+                        Dim strTemp1 As String = strDisplayFormatTx(strDisplayDateTimeFormat) + strSendString + " "
                         txtDisplayPrintf(strTemp1)
 
                         If btnSave.Text = "停止保存" Then
-                            SaveDisplayDatas(strDisplayFormatTx(strDisplayDateTimeFormat) + strTemp + " ", txtDisplaySavePath.Text)
+                            SaveDisplayDatas(strDisplayFormatTx(strDisplayDateTimeFormat) + strSendString + " ", txtDisplaySavePath.Text)
                         End If
                     End If
 
@@ -744,7 +737,7 @@ Partial Public Class sendAutoParity
             End If
             If intAutoCheckOptionSend1 = 4 Then
                 Dim instance As New BCC
-                Dim arrBytes() As Byte = CType(stringToHexStrArr(txtSendData1.Text), Byte())
+                Dim arrBytes() As Byte = stringToHexStrArr(txtSendData1.Text)
                 Dim strCheck As String = Hex(instance.checksum(arrBytes, 0, arrBytes.Length - 1))
                 ' A single hex digit is padded to two so the checksum keeps the two-digit byte
                 ' format.

@@ -28,7 +28,7 @@ Public Class txtDisplay2
         boolHexAsciiBothDisplay = True
         ' Index 6 is the Hex entry. The stored value must be a number and a valid list index, or
         ' the assignment throws.
-        cbxDisplayOption.SelectedIndex = CInt(GetSetting("SerialPort1", "txtDisplay2", "cbxDisplayOption", CStr(6)))
+        cbxDisplayOption.SelectedIndex = CInt(GetSetting("SerialPort1", "txtDisplay2", "cbxDisplayOption", "6"))
         ' Set again because an unchanged index raises no SelectedIndexChanged.
         sendAutoParity.intCbxOption2 = cbxDisplayOption.SelectedIndex
     End Sub

@@ -109,7 +109,6 @@ Public Class wordWaveform
         Chart1.ChartAreas.Add(ca)
 
         Chart1.Series.Clear()
-        Chart1.Series.Clear()
 
         Dim series1 As New Series("S1")
         series1.ChartArea = "C1"
