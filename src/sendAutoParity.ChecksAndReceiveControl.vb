@@ -468,8 +468,8 @@ Partial Public Class sendAutoParity
 
     '只允许输入数字和退格
     Private Sub txtAutoAddByteNum1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtAutoAddByteNum1.KeyPress
-        ' ChrW(8) is backspace. Every other non-digit key is rejected.
-        If Char.IsDigit(e.KeyChar) Or e.KeyChar = ChrW(8) Then
+        ' Only digits and backspace pass; every other key is rejected.
+        If Char.IsDigit(e.KeyChar) Or e.KeyChar = ControlChars.Back Then
             e.Handled = False
         Else
             e.Handled = True

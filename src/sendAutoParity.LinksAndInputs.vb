@@ -737,10 +737,10 @@ Partial Public Class sendAutoParity
     Private Sub cbxPort_TextChanged(sender As System.Object, e As System.EventArgs) Handles cbxPort.TextChanged
         ' Val reads only the leading number. "70000" is clamped to 65535, and text with no leading
         ' digits reads as 0 and passes unchanged.
-        If (Val(cbxPort.Text) > 65535) Then
+        If (Val(cbxPort.Text) > Net.IPEndPoint.MaxPort) Then
             ' Assigning the clamped value raises TextChanged again; the second pass finds it in
             ' range.
-            cbxPort.Text = 65535
+            cbxPort.Text = Net.IPEndPoint.MaxPort
             lblPort.Text = cbxPort.Text
         Else
             lblPort.Text = cbxPort.Text

@@ -658,8 +658,8 @@ Partial Public Class sendAutoParity
     End Sub
 
     Private Sub txtTimerSend1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtTimerSend1.KeyPress
-        ' Only digits and backspace (ChrW(8)) reach the box, keeping the interval a plain number.
-        If Char.IsDigit(e.KeyChar) Or e.KeyChar = ChrW(8) Then
+        ' Only digits and backspace reach the box, keeping the interval a plain number.
+        If Char.IsDigit(e.KeyChar) Or e.KeyChar = ControlChars.Back Then
             e.Handled = False
         Else
             e.Handled = True
@@ -676,7 +676,7 @@ Partial Public Class sendAutoParity
     End Sub
 
     Private Sub txtTimerSend2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtTimerSend2.KeyPress
-        If Char.IsDigit(e.KeyChar) Or e.KeyChar = ChrW(8) Then
+        If Char.IsDigit(e.KeyChar) Or e.KeyChar = ControlChars.Back Then
             e.Handled = False
         Else
             e.Handled = True
@@ -692,7 +692,7 @@ Partial Public Class sendAutoParity
     End Sub
 
     Private Sub txtTimerSend3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtTimerSend3.KeyPress
-        If Char.IsDigit(e.KeyChar) Or e.KeyChar = ChrW(8) Then
+        If Char.IsDigit(e.KeyChar) Or e.KeyChar = ControlChars.Back Then
             e.Handled = False
         Else
             e.Handled = True
